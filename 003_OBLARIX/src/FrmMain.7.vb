@@ -419,6 +419,25 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ''' <summary>
+    ''' 打印一页：逐行读取streamToPrint，页脚打印页码
+    ''' </summary>
+    Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+        Dim lineHeight As Single = printFont.GetHeight(ev.Graphics)
+        Dim linesPerPage As Integer = Int(ev.MarginBounds.Height / lineHeight)
+        Dim count As Integer = 0
+        Dim line As String = Nothing
+        Do While count < linesPerPage
+            line = streamToPrint.ReadLine()
+            If line Is Nothing Then Exit Do
+            ev.Graphics.DrawString(line, printFont, Brushes.Black, ev.MarginBounds.Left, ev.MarginBounds.Top + count * lineHeight)
+            count += 1
+        Loop
+        PageNum += 1
+        ev.Graphics.DrawString(CStr(PageNum), printFont, Brushes.Black, ev.MarginBounds.Left + ev.MarginBounds.Width / 2, ev.MarginBounds.Bottom + lineHeight)
+        ev.HasMorePages = (line IsNot Nothing AndAlso streamToPrint.Peek() >= 0)
+    End Sub
+
 #End Region
 
 

@@ -81,7 +81,7 @@ Partial Class Frm_实时1
     ''' Enabling the timer here does not interleave with the steps below: a Windows Forms timer
     ''' ticks on the UI thread, so the first tick waits until Load returns.
     ''' </summary>
-    Private Sub Frm_实时1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_实时1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComCmd.RModeConfig = True   '用于MODBUS通讯中
 
         TmrDisplay.Enabled = True

@@ -2182,6 +2182,12 @@ Module Mod_ComProtocol
         保留2
         保留3
         总数
+        急停 = 紧急输入口状态
+        输入口18状态 = 18
+        输入口19状态 = 19
+        输入口20状态 = 20
+        输入口21状态 = 21
+        输入口24状态 = 24
     End Enum
 
     Enum JianKong37
@@ -2223,6 +2229,8 @@ Module Mod_ComProtocol
         保留3
         保留4
         总数
+        可编程输出口19状态 = 19
+        可编程输出口20状态 = 20
     End Enum
 
     Enum JianKong39

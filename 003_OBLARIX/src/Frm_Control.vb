@@ -1,0 +1,4 @@
+' SKELETON: replaced by the real form.
+Public Class Frm_Control
+    Inherits System.Windows.Forms.Form
+End Class
