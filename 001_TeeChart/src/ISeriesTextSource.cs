@@ -10,7 +10,7 @@ namespace TeeChart
   [TypeLibType(4160)]
   [Guid("4061F8F0-1D1C-11D5-9401-006008A7EED4")]
   [ComImport]
-  public interface ISeriesTextSource : ITeeLinked
+  public partial interface ISeriesTextSource : ITeeLinked
   {
     /// <summary>
     /// DispId -552 is the standard OLE DISPID_ABOUTBOX.

@@ -10,7 +10,7 @@ namespace TeeChart
     [Guid("B6C10485-FB89-11D4-93C9-006008A7EED4")]
     [TypeLibType(4176)]
     [ComImport]
-    public interface ITChart
+    public partial interface ITChart
     {
         [DispId(-552)]
         [MethodImpl(MethodImplOptions.InternalCall)]

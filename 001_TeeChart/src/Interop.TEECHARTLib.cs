@@ -167,7 +167,7 @@ namespace TeeChart {
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4176)))]
     [System.Runtime.InteropServices.GuidAttribute("B6C1052B-FB89-11D4-93C9-006008A7EED4")]
-    public interface ITeeListBox : TeeChart.ITeeLinked {
+    public partial interface ITeeListBox : TeeChart.ITeeLinked {
         /// <summary>
         /// COM interop does not inherit base-interface vtable slots from a ComImport base, so the
         /// base member is redeclared first with "new". This keeps slot order matching the native
@@ -398,7 +398,7 @@ namespace TeeChart {
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4176)))]
     [System.Runtime.InteropServices.GuidAttribute("252A62F5-0C94-48E0-90AD-7B64200E53C1")]
-    public interface ITeePreviewPanel : TeeChart.ITeeLinked {
+    public partial interface ITeePreviewPanel : TeeChart.ITeeLinked {
         [System.Runtime.InteropServices.DispIdAttribute(-552)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         new void AboutBox();
@@ -464,7 +464,7 @@ namespace TeeChart {
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4176)))]
     [System.Runtime.InteropServices.GuidAttribute("B6C1052F-FB89-11D4-93C9-006008A7EED4")]
-    public interface ITeePreviewer : TeeChart.ITeeLinked {
+    public partial interface ITeePreviewer : TeeChart.ITeeLinked {
         [System.Runtime.InteropServices.DispIdAttribute(-552)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         new void AboutBox();

@@ -238,7 +238,7 @@ namespace TeeChart
 
         [DispId(48)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        int AddXY([In] double AX, [In] double AY, [In] [MarshalAs(UnmanagedType.BStr)] string ALabel, [In] [ComAliasName("stdole.OLE_COLOR")] uint Value);
+        int AddXY([In] double AX, [In] double AY, [In] [MarshalAs(UnmanagedType.BStr)] [Optional] [DefaultParameterValue("")] string ALabel, [In] [ComAliasName("stdole.OLE_COLOR")] uint Value);
 
         /// <summary>
         /// The CalcXxxPos methods map a point index or value to screen pixels. The ScreenToValue

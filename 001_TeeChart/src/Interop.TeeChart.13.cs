@@ -10,7 +10,7 @@ namespace TeeChart
     /// terminator.
     /// </summary>
     [ComImport, ClassInterface(ClassInterfaceType.None), Guid("B6C10489-FB89-11D4-93C9-006008A7EED4"), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), ComSourceInterfaces("TeeChart.ITChartEvents\0\0")]
-    public class TChartClass : ITChart, TChart, ITChartEvents_Event
+    public partial class TChartClass : ITChart, TChart, ITChartEvents_Event
     {
         /// <summary>
         /// DispId -552 is the standard OLE DISPID_ABOUTBOX, so containers can find this member

@@ -168,7 +168,7 @@ namespace TeeChart
     /// The interface therefore stays out of type-library browsers but can still be called.
     /// </summary>
     [ComImport, TypeLibType((short) 0x1050), Guid("8A48BA34-FA69-4168-A477-026F96344C49")]
-    public interface IChartEditorPanel : ITeeLinked
+    public partial interface IChartEditorPanel : ITeeLinked
     {
         /// <summary>
         /// DispId -552 is the standard OLE about-box dispatch id, so late-bound callers find this

@@ -126,7 +126,7 @@ namespace TeeChart {
     [ComImportAttribute()]
     [GuidAttribute("FD15F1C9-69D8-4FAE-9A96-DD2E0B88DDD4")]
     [TypeLibTypeAttribute(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FHidden)]
-    public interface IChartGrid : ITeeLinked {
+    public partial interface IChartGrid : ITeeLinked {
         
         /// <summary>
         /// -552 is the standard dispatch id for AboutBox.
@@ -222,7 +222,7 @@ namespace TeeChart {
     [ComImportAttribute()]
     [GuidAttribute("9A52F188-2664-4615-B199-B9AA9AD22861")]
     [TypeLibTypeAttribute(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FHidden)]
-    public interface IChartGridNavigator {
+    public partial interface IChartGridNavigator {
         
         [DispIdAttribute(3)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -309,7 +309,7 @@ namespace TeeChart {
     [ComImportAttribute()]
     [GuidAttribute("32268BD8-C0D1-473D-A13C-65AB4A58397B")]
     [TypeLibTypeAttribute(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FHidden)]
-    public interface IChartPageNavigator : ITeeLinked {
+    public partial interface IChartPageNavigator : ITeeLinked {
         
         [DispIdAttribute(-552)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]

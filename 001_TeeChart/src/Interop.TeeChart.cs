@@ -527,7 +527,7 @@ namespace TeeChart {
     [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
     [Guid("2C37B0AD-0FF7-4E18-BF8A-B43469A2C414")]
     [ComImport()]
-    public class ChartEditorPanelClass : IChartEditorPanel, ChartEditorPanel {
+    public partial class ChartEditorPanelClass : IChartEditorPanel, ChartEditorPanel {
         
         // Methods
         [DispId(-552)]
@@ -554,7 +554,7 @@ namespace TeeChart {
     [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
     [Guid("F069C83A-876F-4C9D-B540-D761428606DB")]
     [ComImport()]
-    public class ChartGridClass : IChartGrid, ChartGrid, IChartGridEvents_Event {
+    public partial class ChartGridClass : IChartGrid, ChartGrid, IChartGridEvents_Event {
         
         // Methods
         [DispId(-552)]
@@ -594,7 +594,7 @@ namespace TeeChart {
     [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
     [Guid("A92B03A8-D509-4D2F-A953-B26ED8498AB0")]
     [ComImport()]
-    public class ChartGridNavigatorClass : IChartGridNavigator, ChartGridNavigator {
+    public partial class ChartGridNavigatorClass : IChartGridNavigator, ChartGridNavigator {
         
         // Methods
         [DispId(3)]
@@ -612,7 +612,7 @@ namespace TeeChart {
     [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
     [Guid("C4BB55C5-9F2C-4B46-86F3-F3BB52A83B4E")]
     [ComImport()]
-    public class ChartPageNavigatorClass : IChartPageNavigator, ChartPageNavigator {
+    public partial class ChartPageNavigatorClass : IChartPageNavigator, ChartPageNavigator {
         
         // Methods
         [DispId(-552)]

@@ -8,7 +8,7 @@ namespace TeeChart
     /// No ComSourceInterfaces attribute, so this editor wrapper raises no events to managed code.
     /// </summary>
     [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), ClassInterface(ClassInterfaceType.None), Guid("B6C10530-FB89-11D4-93C9-006008A7EED4")]
-    public class TeeEditorClass : ITeeEditor, TeeEditor
+    public partial class TeeEditorClass : ITeeEditor, TeeEditor
     {
         [DispId(-552), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void AboutBox();

@@ -8,7 +8,7 @@ namespace TeeChart
     /// Series list box wrapper; the GUID must match the registered class for creation to work.
     /// </summary>
     [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), ComSourceInterfaces("TeeChart.ITeeListBoxEvents\0\0"), Guid("B6C1052D-FB89-11D4-93C9-006008A7EED4")]
-    public class TeeListBoxClass : ITeeListBox, TeeListBox, ITeeListBoxEvents_Event
+    public partial class TeeListBoxClass : ITeeListBox, TeeListBox, ITeeListBoxEvents_Event
     {
         [DispId(-552), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void AboutBox();

@@ -9,7 +9,7 @@ namespace TeeChart
     /// ITeePreviewPanelEvents.
     /// </summary>
     [ComImport, Guid("1FDB3FEB-A12B-4A8F-9BA7-CC342949D9AF"), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), ComSourceInterfaces("TeeChart.ITeePreviewPanelEvents\0\0"), ClassInterface(ClassInterfaceType.None)]
-    public class TeePreviewPanelClass : ITeePreviewPanel, TeePreviewPanel, ITeePreviewPanelEvents_Event
+    public partial class TeePreviewPanelClass : ITeePreviewPanel, TeePreviewPanel, ITeePreviewPanelEvents_Event
     {
         [DispId(-552), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void AboutBox();

@@ -9,7 +9,7 @@ namespace TeeChart
     /// it.
     /// </summary>
     [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), Guid("B6C10531-FB89-11D4-93C9-006008A7EED4")]
-    public class TeePreviewerClass : ITeePreviewer, TeePreviewer
+    public partial class TeePreviewerClass : ITeePreviewer, TeePreviewer
     {
         [DispId(-552), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void AboutBox();

@@ -11,7 +11,7 @@ namespace TeeChart {
     [GuidAttribute("4061F8F2-1D1C-11D5-9401-006008A7EED4")]
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate)]
-    public class SeriesTextSourceClass : ISeriesTextSource, SeriesTextSource {
+    public partial class SeriesTextSourceClass : ISeriesTextSource, SeriesTextSource {
         
         /// <summary>
         /// -552 is the standard DISPID_ABOUTBOX, so hosts that show an About dialog find this
