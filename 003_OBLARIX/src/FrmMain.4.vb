@@ -87,6 +87,7 @@ Partial Public Class FrmMain
         Next
         ToolStripTextBox3.EndUpdate()
         Works()
+        IpAddr1.IpAddress = My.Settings.IpAddress
         ''端口初始化
         ComCheck()
         ''========菜单串口更新
@@ -100,7 +101,6 @@ Partial Public Class FrmMain
         ' Setting LFlag after the language click makes that first click only translate the form,
         ' without closing or reopening a child form.
         LFlag = True
-        IpAddr1.IpAddress = My.Settings.IpAddress
         ToolStripTextBox3.Text = My.Settings.ModAddr
         ''===选择需要连接的需要维护的模块
         If TreeView1.Nodes(0).Nodes.Count = 0 Then
