@@ -128,7 +128,7 @@ Public Class PrintExcel
             ' whose Finally would otherwise do the release.
             If Not (excelapplication Is Nothing) Then
                 excelapplication.Quit()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(excelapplication)
+                If System.Runtime.InteropServices.Marshal.IsComObject(excelapplication) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelapplication)
                 excelbook = Nothing
                 excelapplication = Nothing
                 GC.Collect(0)
@@ -615,13 +615,18 @@ Public Class PrintExcel
             excelbook.Save()
 
             ' Opens the saved file with whichever program the system associates with .xls.
-            Process.Start(saveDialog.FileName)
+            Try
+                Process.Start(saveDialog.FileName)
+            Catch ex As Exception
+                ' No program here opens the file (no desktop opener): say where it was saved.
+                MsgBox(str & vbCrLf & saveDialog.FileName, MsgBoxStyle.Information)
+            End Try
         Finally
             ' excelbook is always assigned when this block runs, because a failed open has already
             ' left through the earlier Catch.
             If Not (excelbook Is Nothing) Then
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(excelbook)
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(excelapplication)
+                If System.Runtime.InteropServices.Marshal.IsComObject(excelbook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelbook)
+                If System.Runtime.InteropServices.Marshal.IsComObject(excelapplication) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelapplication)
                 excelbook = Nothing
                 excelapplication = Nothing
                 GC.Collect(0)
