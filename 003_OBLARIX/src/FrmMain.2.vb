@@ -174,6 +174,7 @@ Partial Public Class FrmMain
         Me.Close()
     End Sub
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        If TreeClearing Then Exit Sub
         ' The open section form is closed before the newly selected node is handled.
         fr.Close()
         Select Case e.Node.Text

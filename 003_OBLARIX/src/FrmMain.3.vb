@@ -218,8 +218,8 @@ Partial Public Class FrmMain
         fr.Text = TextStr
         Label1.Text = TextStr
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        ' No AutoSize: a maximized child fills the client area anyway, and under Mono AutoSize
+        ' (GrowAndShrink) on a maximized MDI child resizes it without end, so nothing gets painted.
         ' MdiParent must be set before Show so the form opens inside this window. Without a
         ' control box and maximized, it fills the client area with no buttons of its own.
         fr.MdiParent = Me

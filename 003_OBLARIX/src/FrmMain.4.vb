@@ -92,7 +92,7 @@ Partial Public Class FrmMain
         ComCheck()
         ''========菜单串口更新
         FreshMenuSelect((InitValue(0)), True)
-        TreeView1.Nodes.Clear()
+        ClearTree()
         If InitValue(1) = 0 Then
             中文ToolStripMenuItem.PerformClick()
         ElseIf InitValue(1) = 1 Then
@@ -120,16 +120,21 @@ Partial Public Class FrmMain
         TreeView1.Nodes.Item(0).Expand()
         TreeView1.SelectedNode = TreeView1.Nodes.Item(1)
         Me.WindowState = FormWindowState.Maximized
-        If InitValue(1) = 0 Then
-            ' The IP box sits at a different position for each language. These values must stay
-            ' equal to the ones in the TCP/IP branch of
-            ' ToolStripSplitButton1_SelectedIndexChanged.
-            IpAddr1.Left = 509
-        Else
-            IpAddr1.Left = 555
-        End If
+        PlaceIpAddr()
+    End Sub
 
-        IpAddr1.Top = 26
+    ''' <summary>
+    ''' The IP box (IpAddr1) lies over the tool bar, right after its label ToolStripLabel1, whose
+    ''' right margin keeps the room free. Its place follows the label, whatever the language and
+    ''' the font make the items before it.
+    ''' </summary>
+    Private Sub PlaceIpAddr()
+        IpAddr1.Left = ToolStrip.Left + ToolStripLabel1.Bounds.Right + 2
+        IpAddr1.Top = ToolStrip.Top + Math.Max(0, (ToolStrip.Height - IpAddr1.Height) \ 2)
+    End Sub
+
+    Private Sub ToolStrip_LayoutCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStrip.LayoutCompleted
+        PlaceIpAddr()
     End Sub
 
     Private Sub ToolStripTextBox3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox3.SelectedIndexChanged
@@ -228,13 +233,8 @@ Partial Public Class FrmMain
             Case "TCP/IP"
                 ToolStripLabel3.Visible = True
                 ToolStripTextBox3.Visible = True
-                If InitValue(1) = 0 Then
-                    IpAddr1.Left = 509
-                Else
-                    IpAddr1.Left = 555
-                End If
-                IpAddr1.Top = 26
                 ToolStripLabel1.Visible = True
+                PlaceIpAddr()
                 IpAddr1.Visible = True
             Case Else
                 ToolStripLabel3.Visible = True
@@ -356,6 +356,11 @@ Partial Public Class FrmMain
         Else
             FileName = Application.StartupPath & "\Help_US.chm"
         End If
+        ' Without the file the help viewer has nothing to show: say which file is missing.
+        If Not IO.File.Exists(FileName) Then
+            MsgBox(Info(ParaSet.info_Text.文件不存在) & ": " & FileName, MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.提示))
+            Exit Sub
+        End If
         Help.ShowHelp(Me, FileName)
     End Sub
 #End Region
@@ -423,8 +428,6 @@ Partial Public Class FrmMain
                 Label1.Text = "数据校准"
                 Me.Text = InitValue(0)
                 fr.AutoScroll = True '可出现滚动条
-                fr.AutoSize = True
-                fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '默认只改变大小
                 fr.MdiParent = Me
                 fr.ControlBox = False
                 fr.WindowState = FormWindowState.Maximized
@@ -458,8 +461,6 @@ Partial Public Class FrmMain
                 Label1.Text = "Data Adjust"
                 Me.Text = InitValue(0)
                 fr.AutoScroll = True '可出现滚动条
-                fr.AutoSize = True
-                fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '默认只改变大小
                 fr.MdiParent = Me
                 fr.ControlBox = False
                 fr.WindowState = FormWindowState.Maximized

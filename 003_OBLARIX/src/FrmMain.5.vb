@@ -123,7 +123,7 @@ Partial Public Class FrmMain
 
             ' Root nodes are added in a fixed order, so they always sit at 0 = config, 1 =
             ' monitoring, 2 = calibration. Code below relies on those indexes.
-            TreeView1.Nodes().Clear()
+            ClearTree()
             TreeView1.BeginUpdate()
 
             TreeView1.Nodes.Add("模块配置")
@@ -353,7 +353,7 @@ Partial Public Class FrmMain
 
         ElseIf InitValue(1) = 1 Then
 
-            TreeView1.Nodes().Clear()
+            ClearTree()
 
             TreeView1.Nodes.Add("Edit Config")
 
@@ -579,6 +579,19 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Empties the tree. Mono's TreeNodeCollection.Clear moves the selection to the next node while
+    ''' it removes them, which raises AfterSelect on a half-emptied tree: that handler skips it.
+    ''' </summary>
+    Private Sub ClearTree()
+        TreeClearing = True
+        Try
+            TreeView1.Nodes.Clear()
+        Finally
+            TreeClearing = False
+        End Try
+    End Sub
+
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' Show returns at once, so the main form stays disabled after this handler ends. Something
         ' else has to re-enable it.
@@ -619,6 +632,14 @@ Partial Public Class FrmMain
             CancelFlag = &H0    '所有线程停止
             Application.DoEvents()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' 系统工具: the window that writes the controller's menu language to the module. Modal like the
+    ''' other tool windows; the main loop (TmrMain) keeps running while it is open.
+    ''' </summary>
+    Private Sub 系统工具TToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 系统工具TToolStripMenuItem.Click
+        Frm_Translate.ShowDialog()
     End Sub
 
     Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在线更新ToolStripMenuItem.Click

@@ -81,7 +81,7 @@ Partial Public Class FrmMain
         Me.TreeView1.SelectedNode = Me.TreeView1.Nodes.Item(0).Nodes.Item(0)
     End Sub
 
-    Private Sub HGM7220ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7210ToolStripMenuItem2.Click, HGM7220ToolStripMenuItem2.Click, HGM7210ToolStripMenuItem.Click, HGM7220ToolStripMenuItem.Click
+    Private Sub HGM7220ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7210ToolStripMenuItem2.Click, HGM7220ToolStripMenuItem2.Click, HGM7210ToolStripMenuItem.Click, HGM7220ToolStripMenuItem.Click, HGM7211ToolStripMenuItem.Click, HGM7221ToolStripMenuItem.Click, HGM7211ToolStripMenuItem2.Click, HGM7221ToolStripMenuItem2.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(ParaSet.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
         Dim tmpStr As String = ""
         Fr.Close()
@@ -94,11 +94,8 @@ Partial Public Class FrmMain
         Me.Text = tmpStr
         Me.ToolStripTextBox4.Visible = False
         Me.ToolStripLabel4.Visible = False
-        If tmpStr.StartsWith("HGM7210") Then
-            FreshMenuSelect("HGM7210", False)
-        ElseIf tmpStr.StartsWith("HGM7220") Then
-            FreshMenuSelect("HGM7220", False)
-        End If
+        ' HGM7210, HGM7220, HGM7211 or HGM7221: the menu checks follow the model.
+        FreshMenuSelect(tmpStr, False)
 
         Me.ToolStripTextBox4.Text = ""
         TreeLanguage()
@@ -160,6 +157,28 @@ Partial Public Class FrmMain
         TreeLanguage()
         Me.TreeView1.Nodes.Item(0).Expand()
         Me.TreeView1.SelectedNode = Me.TreeView1.Nodes.Item(0).Nodes.Item(0)
+    End Sub
+
+    ''' <summary>
+    ''' Options > Module > model: selects the model (InitValue(0)), its menu checks, the title and
+    ''' the tree, and keeps the configuration that is in memory (FreshMenuSelect clicks these items
+    ''' after the start, after a file is opened and after the module's configuration is read).
+    ''' </summary>
+    Private Sub ModuleMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7110MenuItem.Click, HGM7120MenuItem.Click, HGM7210MenuItem.Click, HGM7220MenuItem.Click, HGM7211ToolStripMenuItem1.Click, HGM7221ToolStripMenuItem1.Click, HGM7110AToolStripMenuItem2.Click, HGM7120AToolStripMenuItem2.Click, HGM7110DCToolStripMenuItem2.Click
+        Dim itemName As String = CType(sender, ToolStripMenuItem).Name
+        Dim model As String
+        If itemName.StartsWith("HGM7110DC") Then
+            model = "HGM7110-DC"
+        ElseIf itemName.StartsWith("HGM7110A") Or itemName.StartsWith("HGM7120A") Then
+            model = itemName.Substring(0, 8)
+        Else
+            model = itemName.Substring(0, 7)
+        End If
+        Define.InitValue(0) = model
+        Me.Text = model
+        FreshMenuSelect(model, False)
+        TreeLanguage()
+        Me.TreeView1.Nodes.Item(0).Expand()
     End Sub
 
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click

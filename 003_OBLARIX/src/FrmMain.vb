@@ -111,6 +111,8 @@ Partial Public Class FrmMain
     Dim LFlag As Boolean = False
     Dim PNodeIndex, ChildIndex As Integer
     Dim NetErr As Boolean = False
+    ''' <summary>True while ClearTree empties the tree (AfterSelect then does nothing).</summary>
+    Dim TreeClearing As Boolean = False
 
     ''' <summary>
     ''' These fields are kept at form level so their state outlives any single method call.
