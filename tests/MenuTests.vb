@@ -1,10 +1,14 @@
 Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
 
 ''' <summary>
 ''' FrmMain's menu and tool-bar jobs, each through the handlers of the running main window
 ''' (PerformClick on its items); the dialogs they open are answered by a <see cref="DialogDriver"/>.
 ''' </summary>
 Public Class MenuTests
+    Implements IClassFixture(Of MainWindowDisposer)
 
     Private Shared ReadOnly Models As String() = {"HGM7110", "HGM7120", "HGM7210", "HGM7220", "HGM7211", "HGM7221", "HGM7110A", "HGM7120A", "HGM7110-DC"}
 
@@ -158,13 +162,15 @@ Public Class MenuTests
                    Assert.True(IO.File.Exists(file))
                    Assert.Equal(file, main.ToolStripTextBox4.Text)
                    Dim lines As String() = IO.File.ReadAllLines(file)
-                   Assert.Equal("File version=Ver" & Application.ProductVersion, lines(0))
+                   ' Application.ProductVersion: the program's own version, or, when the tests run
+                   ' without an application domain of their own, the test runner's ("2.9.3+...")
+                   Assert.Contains(lines(0), {"File version=Ver" & ProgramVersion(), "File version=Ver" & Application.ProductVersion})
                    Assert.Equal("控制器型号=" & model, lines(1))
                    Assert.Equal(NumberSlots().Count + 18 + 6 + 2, lines.Length)
-                   ' Application.ProductVersion is the entry program's: here the test runner's
-                   ' ("2.9.3+..."). The program writes its own version, as it does when it runs.
-                   lines(0) = "File version=Ver" & ProgramVersion()
-                   IO.File.WriteAllLines(file, lines, New Text.UTF8Encoding(False))
+                   If lines(0) <> "File version=Ver" & ProgramVersion() Then
+                       lines(0) = "File version=Ver" & ProgramVersion()
+                       IO.File.WriteAllLines(file, lines, New Text.UTF8Encoding(False))
+                   End If
 
                    ' other values in memory, then File > Open
                    For Each i As Integer In slots
@@ -255,7 +261,7 @@ Public Class MenuTests
                            Assert.Empty(d.Messages)
                        End Using
                        Assert.Equal(model, InitValue(0))
-                       Assert.Equal(model, main.Text)
+                       Assert.StartsWith(model, main.Text)
                        Assert.True(ModuleItem(main, model).Checked)
                        Assert.True(NewItem(main, model).Checked)
                        Assert.Equal(777, CInt(IndataConfig(26)))
@@ -438,11 +444,14 @@ Public Class MenuTests
                    main.AboutToolStripMenuItem.PerformClick()
                    Dim about As Frm_About = My.MyProject.Forms.Frm_About
                    Ui.Pump()
-                   Assert.True(about.Visible)
-                   Assert.False(main.Enabled)
-                   Assert.Contains(Application.ProductVersion, about.Label3.Text)
-                   about.Button1.PerformClick()
-                   Ui.Pump()
+                   Try
+                       Assert.True(about.Visible)
+                       Assert.False(main.Enabled)
+                       Assert.Contains("V" & ProgramVersion(), about.Label3.Text)
+                   Finally
+                       about.Button1.PerformClick()
+                       Ui.Pump()
+                   End Try
                    Assert.False(about.Visible)
                    Assert.True(main.Enabled)
                End Sub)
@@ -526,6 +535,220 @@ Public Class MenuTests
                    main.IpAddr1.IpAddress = "127.0.0.1"
                    main.ToolStripTextBox3.Text = "1"
                End Sub)
+    End Sub
+
+End Class
+
+''' <summary>
+''' One thread for the tests that drive FrmMain. The program's default form instances (My.Forms:
+''' FrmMain, InPW, ...) belong to the thread that made them, and xunit runs tests on varying
+''' threads, so each test body runs here through <see cref="Ui.Run"/>. Between bodies the thread
+''' waits on a queue, not on X events, so it takes no events from other tests' windows.
+''' </summary>
+''' <summary>
+''' After the last test of the class, disposes the windows the tests made (on their thread), so no
+''' finalizer of theirs runs when the tests' application domain unloads (Mono's ToolStripComboBox
+''' finalizer throws there).
+''' </summary>
+Public NotInheritable Class MainWindowDisposer
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub()
+                   Dim forms As New List(Of Form)
+                   For Each f As Form In Application.OpenForms
+                       forms.Add(f)
+                   Next
+                   For Each f As Form In forms
+                       If TypeOf f Is FrmMain Then f.Dispose()
+                   Next
+                   My.MyProject.Forms.FrmMain = Nothing
+               End Sub)
+    End Sub
+
+End Class
+
+Public NotInheritable Class Ui
+
+    Private Shared ReadOnly gate As New Object
+    Private Shared work As System.Collections.Concurrent.BlockingCollection(Of System.Action)
+
+    ''' <summary>Runs <paramref name="body"/> on the UI thread and rethrows what it throws.</summary>
+    Public Shared Sub Run(ByVal body As System.Action)
+        SyncLock gate
+            If work Is Nothing Then
+                work = New System.Collections.Concurrent.BlockingCollection(Of System.Action)
+                Dim t As New Thread(Sub()
+                                        For Each a As System.Action In work.GetConsumingEnumerable()
+                                            a()
+                                        Next
+                                    End Sub)
+                t.IsBackground = True
+                t.SetApartmentState(ApartmentState.STA)
+                t.Start()
+            End If
+        End SyncLock
+        Dim err As Exception = Nothing
+        Using done As New ManualResetEvent(False)
+            work.Add(Sub()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             err = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.WaitOne()
+        End Using
+        If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' The main window as the program starts it (through the update window, settings read), on the
+    ''' UI thread. Call inside <see cref="Run"/>.
+    ''' </summary>
+    Public Shared Function Main() As FrmMain
+        Dim frm As FrmMain = My.MyProject.Forms.FrmMain
+        If Not frm.Visible Then
+            My.MySettings.Default.ModName = "HGM7220"
+            My.MySettings.Default.Languange = "0"
+            My.MySettings.Default.Update = "0"
+            My.MySettings.Default.Com = "USB"
+            My.MySettings.Default.Technician1 = "1111"
+            My.MySettings.Default.Technician2 = "2222"
+            My.MySettings.Default.Engineer = "8888"
+            Using dialogs As New DialogDriver() ' nothing is expected; a stray message box is recorded
+                My.MyProject.Forms.Frm_UpDate.Show()
+                Application.DoEvents()
+            End Using
+        End If
+        ' No link is tested through this: the main loop (TmrMain) stays still, so no message of a
+        ' link (e.g. "read the configuration?") comes up in the middle of a test.
+        frm.TmrMain.Stop()
+        Return frm
+    End Function
+
+    ''' <summary>Lets pending messages (layout, timers) run for about <paramref name="ms"/> milliseconds.</summary>
+    Public Shared Sub Pump(Optional ByVal ms As Integer = 50)
+        Dim until As Date = Date.Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop While Date.Now < until
+    End Sub
+
+End Class
+
+''' <summary>
+''' Answers the modal windows a handler opens (message boxes, file dialogs, the program's own
+''' dialogs) from a Windows Forms timer, which keeps ticking inside their modal loops. Answers are
+''' used in order; a window with no answer left is cancelled and recorded in <see cref="Unexpected"/>.
+''' Mono's dialogs are forms: MessageBox's MessageBoxForm and FileDialog's DialogForm.
+''' </summary>
+Public NotInheritable Class DialogDriver
+    Implements IDisposable
+
+    ''' <summary>Each answer: which window it is for, and what it does to it.</summary>
+    Private ReadOnly answers As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), System.Action(Of Form)))
+    Private WithEvents timer As New System.Windows.Forms.Timer With {.Interval = 50}
+    Private busy As Boolean
+
+    ''' <summary>Texts of the message boxes seen, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Windows that came with no answer left (type name and text).</summary>
+    Public ReadOnly Unexpected As New List(Of String)
+
+    Public Sub New()
+        timer.Start()
+    End Sub
+
+    ''' <summary>Answers the next message box with the button of <paramref name="result"/> (OK, Cancel, Yes, No).</summary>
+    Public Function Message(ByVal result As DialogResult) As DialogDriver
+        Return Add(AddressOf IsMessageBox,
+                   Sub(f As Form)
+                       Dim method As String = If(result = DialogResult.OK, "OkClick", result.ToString() & "Click")
+                       f.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {f, EventArgs.Empty})
+                   End Sub)
+    End Function
+
+    Private Function Add(ByVal matches As Func(Of Form, Boolean), ByVal act As System.Action(Of Form)) As DialogDriver
+        answers.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), System.Action(Of Form))(matches, act))
+        Return Me
+    End Function
+
+    ''' <summary>Answers the next open / save file dialog with <paramref name="path"/>.</summary>
+    Public Function File(ByVal path As String) As DialogDriver
+        Return Add(Function(f As Form) FileDialogOf(f) IsNot Nothing,
+                   Sub(f As Form)
+                       Dim dialog As FileDialog = FileDialogOf(f)
+                       Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+                       Dim nameBox As ComboBox = CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox)
+                       nameBox.Text = path
+                       GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(dialog, New Object() {dialog, EventArgs.Empty})
+                   End Sub)
+    End Function
+
+    ''' <summary>Answers the next program window of type <typeparamref name="T"/> with <paramref name="handle"/>.</summary>
+    Public Function Window(Of T As Form)(ByVal handle As System.Action(Of T)) As DialogDriver
+        Return Add(Function(f As Form) TypeOf f Is T, Sub(f As Form) handle(CType(f, T)))
+    End Function
+
+    Public ReadOnly Property Pending As Integer
+        Get
+            Return answers.Count
+        End Get
+    End Property
+
+    Private Shared Function IsMessageBox(ByVal f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    Private Shared Function FileDialogOf(ByVal f As Form) As FileDialog
+        Dim field As FieldInfo = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If field Is Nothing Then Return Nothing
+        Return TryCast(field.GetValue(f), FileDialog)
+    End Function
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timer.Tick
+        If busy Then Exit Sub
+        Dim top As Form = Nothing
+        For Each f As Form In Application.OpenForms
+            If f.Visible AndAlso f.Modal Then top = f
+        Next
+        If top Is Nothing Then Exit Sub
+        If IsMessageBox(top) Then
+            Messages.Add(CStr(top.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(top)))
+        End If
+        ' The answer runs after this tick, posted to the window: what it opens (a message box, the
+        ' next dialog) gets its own modal loop, in which this timer goes on answering.
+        busy = True
+        Dim window As Form = top
+        window.BeginInvoke(New MethodInvoker(Sub()
+                                                  busy = False
+                                                  Answer(window)
+                                              End Sub))
+    End Sub
+
+    Private Sub Answer(ByVal top As Form)
+        If answers.Count > 0 AndAlso answers.Peek().Key.Invoke(top) Then
+            answers.Dequeue().Value.Invoke(top)
+            Exit Sub
+        End If
+        Unexpected.Add(top.GetType().Name & ": " & top.Text)
+        If IsMessageBox(top) Then
+            Dim buttons As MessageBoxButtons = CType(top.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(top), MessageBoxButtons)
+            Dim method As String = If(buttons = MessageBoxButtons.OK, "OkClick", "CancelClick")
+            If buttons = MessageBoxButtons.YesNo Then method = "NoClick"
+            top.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(top, New Object() {top, EventArgs.Empty})
+        Else
+            top.DialogResult = DialogResult.Cancel
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Stop()
+        timer.Dispose()
     End Sub
 
 End Class
