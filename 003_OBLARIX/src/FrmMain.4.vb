@@ -129,6 +129,7 @@ Partial Public Class FrmMain
     ''' the font make the items before it.
     ''' </summary>
     Private Sub PlaceIpAddr()
+        If IpAddr1 Is Nothing Then Exit Sub ' tool bar laid out while InitializeComponent runs
         IpAddr1.Left = ToolStrip.Left + ToolStripLabel1.Bounds.Right + 2
         IpAddr1.Top = ToolStrip.Top + Math.Max(0, (ToolStrip.Height - IpAddr1.Height) \ 2)
     End Sub
