@@ -14,9 +14,9 @@ Public Class Frm_UpDate
         网络连接超时
     End Enum
 
-    Dim httpURL_XML As String = "http://www.vendor.example/data/download/OBLARIX.xml"
-    Dim httpURL_Exe As String = "http://www.vendor.example/data/download/OBLARIX"
-    Dim httpIP_Ping As String = "203.0.113.10"
+    Dim httpURL_XML As String = My.Settings.UpdateXmlUrl
+    Dim httpURL_Exe As String = My.Settings.UpdateExeUrl
+    Dim httpIP_Ping As String = My.Settings.UpdatePingHost
 
 
     Dim xmlDoc As New XmlDocument
@@ -86,6 +86,7 @@ Public Class Frm_UpDate
         Else
             InitValue(6) = "1"
         End If
+        My.Settings.Update = InitValue(6) : My.Settings.Save()
     End Sub
 
     Private Sub CheckForUpdate()
@@ -311,6 +312,6 @@ Public Class Frm_UpDate
     End Function
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Call Shell("explorer.exe " & " " & "http://www.vendor.example", AppWinStyle.NormalFocus)
+        Call Shell("explorer.exe " & " " & My.Settings.VendorUrl, AppWinStyle.NormalFocus)
     End Sub
 End Class
