@@ -1,0 +1,79 @@
+Imports System.IO
+
+''' <summary>System tool (Frm_Translate): the menu language goes to the controller over the USB link.</summary>
+Public Class TranslateTests
+
+    <Fact>
+    Public Sub WriteSendsFontThenMenuStringsToController()
+        Dim sim As New Simulator.GensetController("HGM7220")
+        Dim log As New StringWriter
+        sim.Log = log
+        CommonV20.UsbHid.SimulatorPort = sim.StartUsb(0)
+        Dim main As FrmMain = My.MyProject.Forms.FrmMain
+        ' The steps are driven here; timers of open forms (TmrMain, the panel's display) would nest
+        ' their DoEvents in the steps' DoEvents, which Mono never returns from.
+        Dim stopped As New List(Of Timer), hidden As New List(Of Form)
+        For Each w As Form In Application.OpenForms
+            If w.Visible Then hidden.Add(w)
+            For Each fi As Reflection.FieldInfo In w.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                Dim t As Timer = TryCast(fi.GetValue(w), Timer)
+                If t IsNot Nothing AndAlso t.Enabled Then t.Stop() : stopped.Add(t)
+            Next
+        Next
+        main.TmrMain.Stop()
+        For Each w As Form In hidden : w.Hide() : Next
+        ' The box WriteFlashString shows at the end is closed from a timer.
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each w As Form In Application.OpenForms
+                                        If w.Modal Then w.Close() : Exit For
+                                    Next
+                                End Sub
+        Dim f As Frm_Translate = My.MyProject.Forms.Frm_Translate
+        Try
+            InitValue(1) = "0" : InitValue(2) = "USB"
+            USB_Com = True : Com_Err = False : ComData_Err = False
+            If RealTimeData Is Nothing Then ReDim RealTimeData(240) : ReDim IndataConfig(987)
+            RealTimeData(170) = 7200
+            StrWord = "" : OtherStrWord = "" : LabelStrWord = "" : OtherStrWordUcode = "" : LabelStrWordUcode = ""
+            f.Show()
+            Assert.Equal("主菜单", f.DataGridView1.Rows(0).Cells(1).Value)
+            f.DataGridView1.Rows(1).Cells(1).Value = "参数设置A"
+            f.Button2.PerformClick()
+            Assert.False(f.Button2.Enabled)
+            Assert.True(ComCmd.WriteFlag And ComCmd.WriteChars And ComCmd.WriteLangString)
+            Dim sent As String = MenuString
+            closer.Start()
+            WorkNum = 11
+            HGM7200_Main() : HGM7200_Main() : HGM7200_Main()   ' steps 12 (erase font), 13 (font, codes), 14 (strings)
+            closer.Stop()
+            Assert.True(f.Button2.Enabled)
+            Assert.False(ComCmd.WriteLangString)
+
+            ' In order: font regions erased, font written and closed (2), strings erased, strings written.
+            Dim lines As New List(Of String)
+            For Each l As String In log.ToString().Split(ControlChars.Lf)
+                If l.Contains(" flash ") Then lines.Add(l.Substring(l.IndexOf("flash")).Trim())
+            Next
+            Assert.Equal("flash &H0803E000 command 0", lines(0))
+            Dim fontWrite As Integer = lines.IndexOf("flash &H0803E000 write 52 bytes")
+            Dim fontEnd As Integer = lines.IndexOf("flash &H0803E000 command 2")
+            Dim strErase As Integer = lines.IndexOf("flash &H08038000 command 0")
+            Dim strWrite As Integer = lines.FindIndex(Function(l) l.StartsWith("flash &H08038000 write"))
+            Assert.True(0 < fontWrite And fontWrite < fontEnd And fontEnd < strErase And strErase < strWrite)
+            ' The whole MenuString (22 bytes a menu item) is in the controller's flash.
+            Assert.Equal(44 * f.DataGridView1.Rows.Count, Len(sent))
+            For k As Integer = 0 To Len(sent) \ 2 - 1
+                Assert.Equal(CByte("&H" & sent.Substring(2 * k, 2)), sim.Flash(CUInt(&H8038000 + k)))
+            Next
+        Finally
+            closer.Dispose()
+            f.Close()
+            USB_Com = False : InitValue(2) = My.MySettings.Default.Com
+            sim.Stop()
+            For Each t As Timer In stopped : t.Start() : Next
+            For Each w As Form In hidden : w.Show() : Next
+        End Try
+    End Sub
+
+End Class
