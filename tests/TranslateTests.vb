@@ -1,18 +1,24 @@
 Imports System.IO
 
-''' <summary>System tool (Frm_Translate): the menu language goes to the controller over the USB link.</summary>
+''' <summary>
+''' System tool (Frm_Translate) and label glyphs: font and menu strings go to the controller over the
+''' USB link. The controller stand-in runs in the test process; the test drives HGM7200_Main's steps
+''' and closes the program's message boxes from a timer.
+''' </summary>
 Public Class TranslateTests
+    Implements IDisposable
 
-    <Fact>
-    Public Sub WriteSendsFontThenMenuStringsToController()
-        Dim sim As New Simulator.GensetController("HGM7220")
-        Dim log As New StringWriter
+    Private ReadOnly sim As New Simulator.GensetController("HGM7220")
+    Private ReadOnly log As New StringWriter
+    Private ReadOnly stopped As New List(Of Timer), hidden As New List(Of Form)
+    Private ReadOnly closer As New Timer With {.Interval = 200}
+
+    Public Sub New()
         sim.Log = log
         CommonV20.UsbHid.SimulatorPort = sim.StartUsb(0)
         Dim main As FrmMain = My.MyProject.Forms.FrmMain
         ' The steps are driven here; timers of open forms (TmrMain, the panel's display) would nest
-        ' their DoEvents in the steps' DoEvents, which Mono never returns from.
-        Dim stopped As New List(Of Timer), hidden As New List(Of Form)
+        ' their DoEvents in the steps' DoEvents, which Mono does not return from.
         For Each w As Form In Application.OpenForms
             If w.Visible Then hidden.Add(w)
             For Each fi As Reflection.FieldInfo In w.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
@@ -22,20 +28,40 @@ Public Class TranslateTests
         Next
         main.TmrMain.Stop()
         For Each w As Form In hidden : w.Hide() : Next
-        ' The box WriteFlashString shows at the end is closed from a timer.
-        Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
                                     For Each w As Form In Application.OpenForms
                                         If w.Modal Then w.Close() : Exit For
                                     Next
                                 End Sub
+        InitValue(1) = "0" : InitValue(2) = "USB" : ModAddr = 1
+        USB_Com = True : ComStyle = 2 : Com_Err = False : ComData_Err = False : Com_Hold = False
+        ComCmd = New Cmd()
+        If RealTimeData Is Nothing Then ReDim RealTimeData(240) : ReDim IndataConfig(987) : ReDim ModConfig(987)
+        RealTimeData(170) = 7200 : RealTimeData(171) = 0
+        StrWord = "" : OtherStrWord = "" : LabelStrWord = "" : OtherStrWordUcode = "" : LabelStrWordUcode = ""
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        USB_Com = False : InitValue(2) = My.MySettings.Default.Com
+        sim.Stop()
+        For Each t As Timer In stopped : t.Start() : Next
+        For Each w As Form In hidden : w.Show() : Next
+    End Sub
+
+    ''' <summary>The "flash" lines of the stand-in's log, oldest first.</summary>
+    Private Function FlashLines() As List(Of String)
+        Dim lines As New List(Of String)
+        For Each l As String In log.ToString().Split(ControlChars.Lf)
+            If l.Contains(" flash ") Then lines.Add(l.Substring(l.IndexOf("flash")).Trim())
+        Next
+        Return lines
+    End Function
+
+    <Fact>
+    Public Sub WriteSendsFontThenMenuStringsToController()
         Dim f As Frm_Translate = My.MyProject.Forms.Frm_Translate
         Try
-            InitValue(1) = "0" : InitValue(2) = "USB"
-            USB_Com = True : Com_Err = False : ComData_Err = False
-            If RealTimeData Is Nothing Then ReDim RealTimeData(240) : ReDim IndataConfig(987)
-            RealTimeData(170) = 7200
-            StrWord = "" : OtherStrWord = "" : LabelStrWord = "" : OtherStrWordUcode = "" : LabelStrWordUcode = ""
             f.Show()
             Assert.Equal("主菜单", f.DataGridView1.Rows(0).Cells(1).Value)
             f.DataGridView1.Rows(1).Cells(1).Value = "参数设置A"
@@ -51,10 +77,7 @@ Public Class TranslateTests
             Assert.False(ComCmd.WriteLangString)
 
             ' In order: font regions erased, font written and closed (2), strings erased, strings written.
-            Dim lines As New List(Of String)
-            For Each l As String In log.ToString().Split(ControlChars.Lf)
-                If l.Contains(" flash ") Then lines.Add(l.Substring(l.IndexOf("flash")).Trim())
-            Next
+            Dim lines As List(Of String) = FlashLines()
             Assert.Equal("flash &H0803E000 command 0", lines(0))
             Dim fontWrite As Integer = lines.IndexOf("flash &H0803E000 write 52 bytes")
             Dim fontEnd As Integer = lines.IndexOf("flash &H0803E000 command 2")
@@ -67,13 +90,30 @@ Public Class TranslateTests
                 Assert.Equal(CByte("&H" & sent.Substring(2 * k, 2)), sim.Flash(CUInt(&H8038000 + k)))
             Next
         Finally
-            closer.Dispose()
             f.Close()
-            USB_Com = False : InitValue(2) = My.MySettings.Default.Com
-            sim.Stop()
-            For Each t As Timer In stopped : t.Start() : Next
-            For Each w As Form In hidden : w.Show() : Next
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationWithNewLabelCharactersWritesTheirGlyphsFirst()
+        Config_string.传感器1字符串 = "新标签"
+        WriteZiKuFlag = True
+        ComCmd.WConfig = True
+        closer.Start()
+        WorkNum = 6
+        For i As Integer = 1 To 40
+            HGM7200_Main()
+            If Not ComCmd.WConfig Then Exit For
+        Next
+        closer.Stop()
+        Assert.False(ComCmd.WConfig)
+        Assert.False(WriteZiKuFlag)
+        Assert.Equal("新标签", LabelStrWord)
+        ' Font erased and written before the label's words (IndataConfig &H185 on, register 2033 on).
+        Dim lines As List(Of String) = FlashLines()
+        Dim fontEnd As Integer = log.ToString().IndexOf("flash &H0803E000 command 2")
+        Assert.True(lines.IndexOf("flash &H0803E000 command 0") = 0 And fontEnd > 0)
+        Assert.True(log.ToString().IndexOf("write 2033 = ") > fontEnd)
     End Sub
 
 End Class
