@@ -13,7 +13,7 @@ namespace AxTeeChart
 		, System.Windows.Forms.AxHost.Clsid("{b6c10489-fb89-11d4-93c9-006008a7eed4}")
 		, DefaultEvent("OnAfterDraw") 
 	]
-	public class AxTChart : System.Windows.Forms.AxHost
+	public class AxTChart : AxHostStandIn
 	{
 		/// <summary>
 		/// Each event gets its own key object, compared by reference in the Events list. Two events
