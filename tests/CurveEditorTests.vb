@@ -48,6 +48,7 @@ Public Class CurveEditorTests
         Assert.Equal(New UShort() {15, 15, 15, 15, 15, 15, 15, 15}, IndataConfig.Skip(X0).Take(8).ToArray())
         Assert.Equal(New UShort() {0, 120, 120, 120, 120, 120, 120, 120}, IndataConfig.Skip(Y0).Take(8).ToArray())
         Assert.True(f.IsDisposed)
+        Curve_CommBox.Dispose()
     End Sub
 
 End Class
