@@ -91,7 +91,7 @@ namespace AxTeeChart
             get
             {
                 Rectangle r = host.ClientRectangle;
-                return Rectangle.FromLTRB(r.Left + 55, r.Top + 30, Math.Max(r.Left + 56, r.Right - 20), Math.Max(r.Top + 31, r.Bottom - 28));
+                return Rectangle.FromLTRB(r.Left + 55, r.Top + 30, Math.Max(r.Left + 56, r.Right - 60), Math.Max(r.Top + 31, r.Bottom - 28));
             }
         }
 
