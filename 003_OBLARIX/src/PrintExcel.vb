@@ -949,6 +949,7 @@ Public Class PrintExcel
             Me.Getname1(i + 35) = "起动成功频率(%)"
             Me.Getname1(i + 36) = "起动成功转速(%)"
             Me.Getname1(i + 37) = "起动成功油压(kPa)"
+            Me.Getname1(i + 38) = ""   ' Index 77 has no name (reserved); Active needs a label to test, so it prints as a bare value.
             '-----------------------ECU参数
             Me.Getname1(i + 39) = "发动机怠速转速(r/min)"
             Me.Getname1(i + 40) = "ECU显示参数"
@@ -1813,6 +1814,7 @@ Public Class PrintExcel
             Me.Getname1(i + 35) = "Disconnect Freq"
             Me.Getname1(i + 36) = "Disconnect Speed"
             Me.Getname1(i + 37) = "Disconnect Pressure"
+            Me.Getname1(i + 38) = ""   ' Index 77 has no name (reserved); Active needs a label to test, so it prints as a bare value.
             '-----------------------ECU参数
             Me.Getname1(i + 39) = "Idle Speed(r/min)"
             Me.Getname1(i + 40) = "ECU Parameter"
