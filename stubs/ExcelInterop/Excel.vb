@@ -49,12 +49,6 @@ Namespace Microsoft.Office.Interop.Excel
             Return book
         End Function
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _open.Count
-            End Get
-        End Property
-
         Friend Sub Clear()
             _open.Clear()
         End Sub
@@ -73,12 +67,6 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Sheets As Sheets
             Get
                 Return _sheets
-            End Get
-        End Property
-
-        Public ReadOnly Property FullName As String
-            Get
-                Return _path
             End Get
         End Property
 
@@ -101,12 +89,6 @@ Namespace Microsoft.Office.Interop.Excel
                 Dim i As Integer = CInt(Index)
                 If i < 1 OrElse i > List.Count Then Throw New ArgumentOutOfRangeException(NameOf(Index))
                 Return List(i - 1)
-            End Get
-        End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
             End Get
         End Property
     End Class
@@ -143,15 +125,10 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        ''' <summary>The area an A1-style address names ("B5", "B5:E5", "7:9"); with Cell2, the
-        ''' area from Cell1 to Cell2.</summary>
-        Public ReadOnly Property Range(Cell1 As Object, Optional Cell2 As Object = Nothing) As Range
+        ''' <summary>The area an A1-style address names ("B5", "B5:E5").</summary>
+        Public ReadOnly Property Range(Cell1 As Object) As Range
             Get
-                Dim a As Range = Cells.Address(CStr(Cell1))
-                If Cell2 Is Nothing Then Return a
-                Dim b As Range = Cells.Address(CStr(Cell2))
-                Return New Range(Me, Math.Min(a.Row1, b.Row1), Math.Min(a.Column1, b.Column1),
-                                 Math.Max(a.Row2, b.Row2), Math.Max(a.Column2, b.Column2))
+                Return Cells.Address(CStr(Cell1))
             End Get
         End Property
 
@@ -261,14 +238,13 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         ''' <summary>The top-left cell's value (Nothing when empty); setting it sets every cell of
-        ''' the area. A Range assigned gives its own Value.</summary>
+        ''' the area.</summary>
         Public Property Value As Object
             Get
                 Dim cell As CellData = _sheet.GetCell(Row1, Column1, False)
                 Return If(cell Is Nothing, Nothing, cell.Value)
             End Get
             Set(value As Object)
-                If TypeOf value Is Range Then value = DirectCast(value, Range).Value
                 ForEachCell(Sub(cell) cell.Value = value)
             End Set
         End Property

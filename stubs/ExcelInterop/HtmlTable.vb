@@ -39,7 +39,7 @@ Namespace Microsoft.Office.Interop.Excel
                 If Style(tr).TryGetValue("height", height) Then row.Height = Points(height)
                 Dim c As Integer = 0
                 For Each td As XElement In tr.Elements()
-                    If td.Name.LocalName <> "td" AndAlso td.Name.LocalName <> "th" Then Continue For
+                    If td.Name.LocalName <> "td" Then Continue For
                     c += 1
                     Do While covered.Contains(Key(r, c))
                         c += 1
@@ -48,7 +48,7 @@ Namespace Microsoft.Office.Interop.Excel
                     If td.Value <> "" Then cell.Value = td.Value
                     Dim css As Dictionary(Of String, String) = Style(td)
                     Dim weight As String = Nothing
-                    cell.Bold = td.Name.LocalName = "th" OrElse (css.TryGetValue("font-weight", weight) AndAlso (weight = "bold" OrElse weight = "700"))
+                    cell.Bold = css.TryGetValue("font-weight", weight) AndAlso (weight = "bold" OrElse weight = "700")
                     Dim space As String = Nothing
                     cell.Wrap = css.TryGetValue("white-space", space) AndAlso space = "normal"
                     cell.MergeRows = Span(td, "rowspan")
@@ -158,13 +158,11 @@ Namespace Microsoft.Office.Interop.Excel
             Return css
         End Function
 
-        ''' <summary>A CSS length in points: "25pt", "25" (points) or "20px".</summary>
+        ''' <summary>A CSS length in points: "25pt" or "25".</summary>
         Private Function Points(length As String) As Double
-            Dim factor As Double = 1
-            If length.EndsWith("px") Then factor = 0.75
             Dim number As Double
-            Double.TryParse(length.TrimEnd("p"c, "t"c, "x"c), NumberStyles.Float, CultureInfo.InvariantCulture, number)
-            Return number * factor
+            Double.TryParse(length.TrimEnd("p"c, "t"c), NumberStyles.Float, CultureInfo.InvariantCulture, number)
+            Return number
         End Function
 
         Private Function Span(td As XElement, name As String) As Integer
