@@ -669,6 +669,7 @@ Public Class GensetController
                         s.Write(reply, 0, reply.Length)
                         s.Flush()
                     Catch ex As Exception
+                        If _stopping Then Exit Do
                         Report("RTU", "write failed: " & ex.Message)
                     End Try
                 Else
