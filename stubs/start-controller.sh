@@ -20,8 +20,9 @@ model=${1:-HGM7220}
 [ $# -gt 0 ] && shift
 tty=${SIM_TTY:-/dev/ttyUSB9}
 simtty=${SIM_END:-/tmp/simtty}
-sim=$here/Simulator/bin/Release/net48/Simulator.exe
-
+# Built by `dotnet build OBLARIX.slnx` (Debug) or on its own (Release); built here if neither is.
+sim=$here/Simulator/bin/Debug/net48/Simulator.exe
+[ -f "$sim" ] || sim=$here/Simulator/bin/Release/net48/Simulator.exe
 if [ ! -f "$sim" ]; then
     dotnet build -c Release "$here/Simulator/Simulator.vbproj" >&2
 fi

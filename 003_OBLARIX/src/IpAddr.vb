@@ -12,6 +12,8 @@ Imports System.Windows.Forms
 ''' caps a part at 255, and moves to the next part after three digits or on "." / space;
 ''' Backspace in an empty part and the arrow keys at either end move between parts.
 ''' Common.OpenCom reads IpAddress when it connects; FrmMain keeps it in My.Settings.IpAddress.
+''' The inner controls have names of their own (IpPart1..4, IpDot1..3), so resources applied to
+''' the form's controls by name (LanguageHelper) do not reach them.
 ''' </summary>
 <DefaultEvent("IpAddressChanged"), DefaultProperty("IpAddress")>
 Public Class IpAddr
@@ -30,20 +32,20 @@ Public Class IpAddr
             AddHandler box.TextChanged, AddressOf Box_TextChanged
             AddHandler box.Leave, AddressOf Box_Leave
         Next
-        For Each dot As Label In New Label() {Label1, Label2, Label3}
+        For Each dot As Label In New Label() {IpDot1, IpDot2, IpDot3}
             AddHandler dot.Click, Sub(sender As Object, e As EventArgs) NextBox(CType(sender, Label)).Focus()
         Next
     End Sub
 
     Private Function Boxes() As TextBox()
-        Return New TextBox() {TextBox1, TextBox2, TextBox3, TextBox4}
+        Return New TextBox() {IpPart1, IpPart2, IpPart3, IpPart4}
     End Function
 
     ''' <summary>The text box after a dot.</summary>
     Private Function NextBox(dot As Label) As TextBox
-        If dot Is Label1 Then Return TextBox2
-        If dot Is Label2 Then Return TextBox3
-        Return TextBox4
+        If dot Is IpDot1 Then Return IpPart2
+        If dot Is IpDot2 Then Return IpPart3
+        Return IpPart4
     End Function
 
 #Region "Properties"
@@ -153,14 +155,14 @@ Public Class IpAddr
     ''' <summary>Spreads the four boxes and three dots over the width, boxes centred vertically.</summary>
     Protected Overrides Sub OnLayout(e As LayoutEventArgs)
         MyBase.OnLayout(e)
-        If TextBox1 Is Nothing Then Exit Sub
+        If IpPart1 Is Nothing Then Exit Sub
         Dim area As Rectangle = ClientRectangle
         Dim dotWidth As Integer = Math.Max(4, TextRenderer.MeasureText(".", Font).Width - 4)
         Dim boxWidth As Integer = Math.Max(8, (area.Width - 3 * dotWidth) \ 4)
-        Dim boxHeight As Integer = TextBox1.PreferredHeight
+        Dim boxHeight As Integer = IpPart1.PreferredHeight
         Dim top As Integer = Math.Max(0, (area.Height - boxHeight) \ 2)
         Dim x As Integer = area.Left
-        Dim dots As Label() = {Label1, Label2, Label3}
+        Dim dots As Label() = {IpDot1, IpDot2, IpDot3}
         Dim parts As TextBox() = Boxes()
         For i As Integer = 0 To 3
             parts(i).SetBounds(x, top, boxWidth, boxHeight)
