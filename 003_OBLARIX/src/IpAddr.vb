@@ -1,9 +1,4 @@
-Option Strict On
-Option Explicit On
-
 Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' IP address box of the main tool bar (FrmMain.IpAddr1, shown for the "TCP/IP" link): four

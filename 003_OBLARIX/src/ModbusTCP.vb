@@ -1,6 +1,3 @@
-Option Strict On
-Option Explicit On
-
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
