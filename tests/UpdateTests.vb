@@ -48,7 +48,6 @@ Public Class UpdateTests
             Assert.Equal(3, f.TreeView1.Nodes(0).Nodes.Count)
             f.Dispose()
             ' Server down: a connection failure, so the start goes on to FrmMain.
-            My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:" & port & "/OBLARIX.xml"
             server.Kill() : server.WaitForExit()
             f = New Frm_UpDate
             Assert.Equal(Frm_UpDate.ReturnInfo.网络连接失败, f.ReadInformation())
