@@ -105,6 +105,19 @@ Public Class CommTests
     End Sub
 
     <Fact>
+    Public Sub PortMenuChoosesTheClickedLink()
+        Prepare()
+        _sim = New GensetController("HGM7211")
+        _sim.StartUsb(UsbPort)
+        CommonV20.UsbHid.SimulatorPort = UsbPort
+        ChooseLink("TCP/IP")
+        Dim usb As ToolStripItem = _main.端口UToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "USB")
+        usb.PerformClick()                                   ' 连接 > 端口 > USB
+        Assert.Equal("USB", CStr(_main.ToolStripSplitButton1.SelectedItem))
+        WaitConnected("HGM7211")
+    End Sub
+
+    <Fact>
     Public Sub ReadAfterTheOfferAndFromTheToolBarFillsTheConfigurationFromTheModule()
         Prepare(offerToRead:=True)
         _readOffer = DialogResult.OK

@@ -195,12 +195,12 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The index of the highlighted menu item is used directly as the combo box index.
+    ''' The index of the clicked menu item is used directly as the combo box index.
     ''' </summary>
     Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownItemClicked
         Dim wCom As Byte
-        For wCom = 0 To 端口UToolStripMenuItem.DropDownItems.Count
-            If 端口UToolStripMenuItem.DropDownItems.Item(wCom).Selected Then
+        For wCom = 0 To 端口UToolStripMenuItem.DropDownItems.Count - 1
+            If 端口UToolStripMenuItem.DropDownItems.Item(wCom) Is CType(e, ToolStripItemClickedEventArgs).ClickedItem Then
                 ToolStripSplitButton1.SelectedIndex = wCom
                 Exit For
             End If
