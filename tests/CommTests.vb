@@ -38,11 +38,7 @@ Public Class CommTests
         If TCPClient IsNot Nothing Then TCPClient.DisConnect() : TCPClient = Nothing
         If COM.IsOpen Then COM.Close()
         If _sim IsNot Nothing Then _sim.Dispose()
-        If _socat IsNot Nothing AndAlso Not _socat.HasExited Then
-            ' TERM, so socat removes its links.
-            Process.Start("kill", _socat.Id.ToString()).WaitForExit()
-            _socat.WaitForExit(2000)
-        End If
+        StopSocat()
     End Sub
 
     <Fact>
@@ -61,6 +57,16 @@ Public Class CommTests
         Pump(600)
         Assert.Single(_messages, Info(ParaSet.info_Text.通讯已连接是否读取配置))
         Assert.False(ComCmd.RConfig)
+
+        ' The alarm banner follows the status bits (word 0: bit 1 shutdown, 2 warning).
+        _sim.SetRegister(0, (1 << 9) Or (1 << 2))
+        Assert.True(WaitFor(Function() _main.ToolStripStatusLabel6.Text = Info(ParaSet.info_Text.警告报警), 3))
+        Assert.True(_main.ToolStripStatusLabel6.Visible)
+        _sim.SetRegister(0, (1 << 9) Or (1 << 1) Or (1 << 2))
+        Assert.True(WaitFor(Function() _main.ToolStripStatusLabel6.Text = Info(ParaSet.info_Text.停机报警), 3))
+        _sim.SetRegister(0, 1 << 9)
+        Assert.True(WaitFor(Function() _main.ToolStripStatusLabel6.Text = "", 3))
+        Assert.False(_main.ToolStripStatusLabel6.Visible)
     End Sub
 
     <Fact>
@@ -102,6 +108,31 @@ Public Class CommTests
         Assert.Equal(SerialPort, COM.PortName)
         Assert.Contains("RTU  read 47 x 120", log.ToString())
         Assert.Empty(_messages)
+    End Sub
+
+    ''' <summary>A serial port that cannot be opened (here one that went away after the list was made).</summary>
+    <Fact>
+    Public Sub SerialPortThatFailsToOpenShowsItsErrorAndWorksWhenChosenAgainOnceThere()
+        Assert.True(File.ReadAllText("/proc/self/maps").Contains("libptyshim"),
+                    "run the tests with LD_PRELOAD=<abs>/stubs/ptyshim/libptyshim.so")
+        Prepare()
+        StartSocat()
+        _main.ToolStripButton7.PerformClick()
+        StopSocat()
+        ChooseLink(SerialPort)
+        Assert.True(WaitFor(Function() _messages.Count > 0, 3))
+        Assert.True(Com_Err)
+        Assert.False(COM.IsOpen)
+        Assert.True(WaitFor(Function() _main.ToolStripStatusLabel2.Text = Info(ParaSet.info_Text.未连接), 3))
+        Pump(600)
+        Assert.Single(_messages)                             ' the error is shown once, not on every pass
+
+        StartSocat()
+        _sim = New GensetController("HGM7110A")
+        _sim.StartRtu(SimulatorEnd)
+        ChooseLink(SerialPort)
+        WaitConnected("HGM7110A")
+        Assert.True(COM.IsOpen)
     End Sub
 
     <Fact>
@@ -462,6 +493,13 @@ Public Class CommTests
         Next
         _socat = Process.Start(New ProcessStartInfo("socat", String.Format("pty,raw,echo=0,link={0} pty,raw,echo=0,link={1}", SerialPort, SimulatorEnd)) With {.UseShellExecute = False})
         Assert.True(WaitFor(Function() File.Exists(SerialPort) AndAlso File.Exists(SimulatorEnd), 5), "socat did not make " & SerialPort)
+    End Sub
+
+    Private Sub StopSocat()
+        If _socat Is Nothing OrElse _socat.HasExited Then Return
+        ' TERM, so socat removes its links.
+        Process.Start("kill", _socat.Id.ToString()).WaitForExit()
+        _socat.WaitForExit(2000)
     End Sub
 
 #End Region
