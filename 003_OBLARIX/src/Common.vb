@@ -78,8 +78,8 @@ Module Common
 ErrorHandler:
         ' 48 is the exclamation style. Any exception from Close, Open or Connect lands here and
         ' sets Com_Err, which also makes ReadWriteData stop at once.
-        MsgBox(Err.Description, 48)
-        Com_Err = True : Return False
+        Com_Err = True : MsgBox(Err.Description, 48)
+        Return False
     End Function
 
     ''' <summary>
