@@ -31,6 +31,8 @@ Public Class CommTests
     Private ReadOnly _messages As New List(Of String)
     ''' <summary>The answer to the offer to read the configuration after connecting.</summary>
     Private _readOffer As DialogResult = DialogResult.Cancel
+    ''' <summary>The answer to the confirmation before writing the configuration.</summary>
+    Private _confirmWrite As DialogResult = DialogResult.OK
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If _main IsNot Nothing Then _main.TmrMain.Stop()
@@ -192,10 +194,16 @@ Public Class CommTests
         IndataConfig(800) = 7                 ' 3035
         IndataConfig_V86(3) = 12              ' &H4D9 + 3
 
-        ' Without permission the password dialog comes and nothing is written.
+        ' Cancel at the confirmation: nothing more is said and nothing is written.
+        _confirmWrite = DialogResult.Cancel
+        _messages.Clear()
+        _main.ToolStripButton8.PerformClick()
+        Assert.Equal({Info(ParaSet.info_Text.确认将配置写入模块_非专业人员请勿操作)}, _messages.ToArray())
+        ' Without permission the password dialog comes; closed, it leaves no permission and nothing is written.
+        _confirmWrite = DialogResult.OK
         OperatePower = 0
         _main.ToolStripButton8.PerformClick()
-        Assert.Contains("InPW", _messages)
+        Assert.Equal({"InPW", Info(ParaSet.info_Text.密码错误或无权操作)}, _messages.Skip(2).ToArray())
         Pump(500)
         Assert.Empty(_sim.Writes)
 
@@ -436,7 +444,8 @@ Public Class CommTests
                 Case "MessageBoxForm"
                     Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f))
                     _messages.Add(text)
-                    f.DialogResult = If(text = Info(ParaSet.info_Text.通讯已连接是否读取配置), _readOffer, DialogResult.OK)
+                    f.DialogResult = If(text = Info(ParaSet.info_Text.通讯已连接是否读取配置), _readOffer,
+                                        If(text = Info(ParaSet.info_Text.确认将配置写入模块_非专业人员请勿操作), _confirmWrite, DialogResult.OK))
                 Case "InPW"
                     If f.Visible Then
                         _messages.Add("InPW")

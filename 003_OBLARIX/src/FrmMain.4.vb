@@ -384,10 +384,9 @@ Partial Public Class FrmMain
                 ComCmd.RModeConfig = True
 
                 ComCmd.WConfig = True
+            Else
+                MsgBox(Info(ParaSet.info_Text.密码错误或无权操作), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             End If
-        Else
-            MsgBox(Info(ParaSet.info_Text.密码错误或无权操作), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
-
         End If
     End Sub
 
