@@ -220,6 +220,34 @@ Public Class CommTests
     End Sub
 
     <Fact>
+    Public Sub Hgm7110DcReadsAndWritesItsBatteryAndCurrentBlocksToo()
+        Prepare(offerToRead:=True)
+        _readOffer = DialogResult.OK
+        _sim = New GensetController("HGM7110-DC")
+        For Each r In {4500, 4571, 1419, 1453}
+            _sim.SetRegister(r, 30000 + r)
+        Next
+        _sim.StartTcp(502)
+        _main.IpAddr1.IpAddress = "127.0.0.1"
+        ChooseLink("TCP/IP")
+        WaitConnected("HGM7110-DC")
+        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.读取配置完成)), 8), String.Join(" | ", _messages))
+        AssertConfigurationIsTheModules()
+        For k As Integer = 0 To 71
+            Assert.Equal(_sim.GetRegister(4500 + k), CInt(IndataConfig(881 + k)))
+        Next
+        For k As Integer = 0 To 34
+            Assert.Equal(_sim.GetRegister(1419 + k), CInt(IndataConfig(953 + k)))
+        Next
+
+        IndataConfig(900) = 11                ' 4519
+        IndataConfig(987) = 12                ' 1453
+        _main.ToolStripButton8.PerformClick()
+        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.模块配置写入完成)), 8), String.Join(" | ", _messages))
+        Assert.Equal({"reg 4519 = 11", "reg 1453 = 12"}, _sim.Writes.Select(Function(w) w.ToString()).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub FailingTcpIpLinkShowsNotConnectedAndRecoversWhenTheModuleComesUp()
         Prepare()
         _main.IpAddr1.IpAddress = "127.0.0.1"
