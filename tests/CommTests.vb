@@ -20,7 +20,8 @@ Public Class CommTests
     Implements IDisposable
 
     Private Const UsbPort As Integer = 5031
-    Private Const SerialPort As String = "/dev/ttyUSB9"
+    ''' <summary>Listed by Mono's SerialPort.GetPortNames; not the start script's /dev/ttyUSB9, which a running stand-in may hold.</summary>
+    Private Const SerialPort As String = "/dev/ttyUSB7"
     Private Const SimulatorEnd As String = "/tmp/commtests_simtty"
 
     Private _sim As GensetController
