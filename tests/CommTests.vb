@@ -36,7 +36,12 @@ Public Class CommTests
     Private _confirmWrite As DialogResult = DialogResult.OK
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If _main IsNot Nothing Then _main.TmrMain.Stop()
+        If _main IsNot Nothing Then
+            _main.TmrMain.Stop()
+            ' Back on the start link, so no later test opens a serial port that is gone.
+            If InitValue(2) <> "TCP/IP" Then _main.ToolStripSplitButton1.SelectedItem = "TCP/IP"
+            Com_Err = False : ComData_Err = False
+        End If
         If _closer IsNot Nothing Then _closer.Dispose()
         If TCPClient IsNot Nothing Then TCPClient.DisConnect() : TCPClient = Nothing
         If COM.IsOpen Then COM.Close()
