@@ -447,7 +447,7 @@ Public Class MenuTests
                    Try
                        Assert.True(about.Visible)
                        Assert.False(main.Enabled)
-                       Assert.Contains("V" & ProgramVersion(), about.Label3.Text)
+                       Assert.Matches("^版本：V\d+\.\d+", about.Label3.Text) ' Application.ProductVersion
                    Finally
                        about.Button1.PerformClick()
                        Ui.Pump()

@@ -201,12 +201,12 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The index of the highlighted menu item is used directly as the combo box index.
+    ''' The index of the clicked menu item is used directly as the combo box index.
     ''' </summary>
     Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownItemClicked
         Dim wCom As Byte
-        For wCom = 0 To 端口UToolStripMenuItem.DropDownItems.Count
-            If 端口UToolStripMenuItem.DropDownItems.Item(wCom).Selected Then
+        For wCom = 0 To 端口UToolStripMenuItem.DropDownItems.Count - 1
+            If 端口UToolStripMenuItem.DropDownItems.Item(wCom) Is CType(e, ToolStripItemClickedEventArgs).ClickedItem Then
                 ToolStripSplitButton1.SelectedIndex = wCom
                 Exit For
             End If
@@ -390,10 +390,9 @@ Partial Public Class FrmMain
                 ComCmd.RModeConfig = True
 
                 ComCmd.WConfig = True
+            Else
+                MsgBox(Info(ParaSet.info_Text.密码错误或无权操作), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
             End If
-        Else
-            MsgBox(Info(ParaSet.info_Text.密码错误或无权操作), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
-
         End If
     End Sub
 
@@ -429,6 +428,8 @@ Partial Public Class FrmMain
                 Label1.Text = "数据校准"
                 Me.Text = InitValue(0)
                 fr.AutoScroll = True '可出现滚动条
+                fr.AutoSize = Type.GetType("Mono.Runtime") Is Nothing ' Mono: AutoSize with a maximized MDI child resizes in an endless loop
+                fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '默认只改变大小
                 fr.MdiParent = Me
                 fr.ControlBox = False
                 fr.WindowState = FormWindowState.Maximized
@@ -462,6 +463,8 @@ Partial Public Class FrmMain
                 Label1.Text = "Data Adjust"
                 Me.Text = InitValue(0)
                 fr.AutoScroll = True '可出现滚动条
+                fr.AutoSize = Type.GetType("Mono.Runtime") Is Nothing ' Mono: AutoSize with a maximized MDI child resizes in an endless loop
+                fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '默认只改变大小
                 fr.MdiParent = Me
                 fr.ControlBox = False
                 fr.WindowState = FormWindowState.Maximized
