@@ -1,4 +1,14 @@
-' SKELETON: replaced by the real form.
+''' <summary>
+''' Oil pressure sensor (IndataConfig 407-449): the sensor block from 407 with its low shutdown and
+''' low warning, the curve and the name (Config_string.传感器2字符串). PrintExcel prints the same
+''' items.
+''' </summary>
 Public Class Frm_Sensor_Oil
-    Inherits System.Windows.Forms.Form
+
+    Protected Overrides Sub BuildItems()
+        Dim body As FlowLayoutPanel = NewBody()
+        BuildSensor(body, 407, Pressure_C, Pressure_E, "(kPa)", False, True, False, True, _
+                    Function() Config_string.传感器2字符串, Sub(v) Config_string.传感器2字符串 = v)
+    End Sub
+
 End Class
