@@ -1,4 +1,11 @@
-' SKELETON: replaced by the real form.
+''' <summary>Timers page, IndataConfig 26-38 (HGM7200_Config_State), in seconds.</summary>
 Public Class Frm_StateDelay
-    Inherits System.Windows.Forms.Form
+
+    Protected Overrides Sub BuildPage()
+        Dim items As New List(Of ConfigItem)
+        For i = HGM7200_PY1 To HGM7200_PY2 - 1
+            items.Add(Num(i, 0, 0, 3600))
+        Next
+        AddGroup(Me, "", items.ToArray())
+    End Sub
 End Class
