@@ -28,6 +28,7 @@ Partial Class Frm_Out_Delay_User
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(760, 560)
         Me.Name = "Frm_Out_Delay_User"
         Me.Text = "Frm_Out_Delay_User"

@@ -16,32 +16,20 @@ Public Class Frm_Out_Delay_User
         End Get
     End Property
 
-    Protected Overrides Sub BuildItems()
-        Dim body As FlowLayoutPanel = NewBody()
-        body.Controls.Add(Label16)
-        Label16.Visible = False
+    Protected Overrides Sub BuildPage()
         Dim n As Integer = OutputNo
         Dim b As Integer = HGM7200_PY11 + CInt([Enum].Parse(GetType(HGM7200_Config_Output), "自定义时间段配置内容" & n & "有效时间段"))
-        Dim states() As String
-        If InitValue(0) = C_Type.HGM7110DC Then
-            states = L(EngState7110DC_C, EngState7110DC_E)
-        Else
-            states = L(EngState_C, EngState_E)
+        Dim statesC() As String = EngState_C, statesE() As String = EngState_E
+        If ModelIs(C_Type.HGM7110DC) Then
+            statesC = EngState7110DC_C
+            statesE = EngState7110DC_E
         End If
-        Dim t As TableLayoutPanel = NewGroup(body, L("自定义时间段输出", "User Defined Time Output ") & n & L("  有效时间段", "  Active in"), 4)
-        Dim boxes(states.Length - 1) As CheckBox
-        For k As Integer = 0 To states.Length - 1
-            boxes(k) = New CheckBox
-            boxes(k).Text = states(k)
-            boxes(k).AutoSize = True
-            t.Controls.Add(boxes(k))
+        Dim bits As New List(Of ConfigItem)
+        For k As Integer = 0 To statesC.Length - 1
+            bits.Add(Bit(b, k).Named(statesC(k), statesE(k)))
         Next
-        BindBits(boxes, b)
-        t = NewGroup(body, L("输出", "Output"))
-        AddNum(t, L("延时输出时间(s)", "Output Delay(s)"), b + 1, 0, 65535)
-        AddNum(t, L("输出时间(s)", "Output Time(s)"), b + 2, 0, 65535)
-        AddCombo(t, L("与输出有效类型", "AND Output Active"), b + 3, L(Av_C, Av_E), 120)
-        AddCombo(t, L("与输出内容", "AND Output"), b + 4, OutputChoices(), 300)
+        AddGroup(Me, Pick("自定义时间段输出" & n & " 有效时间段", "User Defined Time Output " & n & ": Active In"), bits.ToArray())
+        AddGroup(Me, Pick("输出", "Output"), Num(b + 1), Num(b + 2), Choice(b + 3, Av_C, Av_E), OutputChoice(b + 4))
     End Sub
 
 End Class

@@ -20,7 +20,10 @@ Partial Class Frm_Sensor1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBox1.AutoSize = True
+        Me.GroupBox1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.GroupBox1.Location = New System.Drawing.Point(3, 3)
+        Me.GroupBox1.Padding = New System.Windows.Forms.Padding(6, 20, 6, 6)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Text = "GroupBox1"
         Me.Controls.Add(Me.GroupBox1)
@@ -30,6 +33,7 @@ Partial Class Frm_Sensor1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(760, 560)
         Me.Name = "Frm_Sensor1"
         Me.Text = "Frm_Sensor1"

@@ -14,16 +14,15 @@ Public Class Frm_Sensor1
         End Get
     End Property
 
-    Protected Overrides Sub BuildItems()
-        Dim body As FlowLayoutPanel = NewBody()
-        GroupBox1.Controls.Add(body)
+    Protected Overrides Sub BuildPage()
         If SensorBase = 540 Then
-            BuildSensor(body, 540, Nothing, Nothing, "", True, True, True, True, _
+            BuildSensor(GroupBox1, 540, Nothing, Nothing, True, True, True, True, _
                         Function() Config_string.传感器5字符串, Sub(v) Config_string.传感器5字符串 = v)
         Else
-            BuildSensor(body, 497, Nothing, Nothing, "", True, True, True, True, _
+            BuildSensor(GroupBox1, 497, Nothing, Nothing, True, True, True, True, _
                         Function() Config_string.传感器4字符串, Sub(v) Config_string.传感器4字符串 = v)
         End If
+        GroupBox1.Controls("ConfigFlow").Location = New Point(6, 20)
     End Sub
 
 End Class

@@ -5,11 +5,10 @@
 ''' </summary>
 Public Class Frm_Sensor_Level
 
-    Protected Overrides Sub BuildItems()
-        Dim body As FlowLayoutPanel = NewBody()
-        BuildSensor(body, 450, Percentage_C, Percentage_E, "(%)", False, False, False, True, _
+    Protected Overrides Sub BuildPage()
+        BuildSensor(Me, 450, Percentage_C, Percentage_E, False, False, False, True, _
                     Function() Config_string.传感器3字符串, Sub(v) Config_string.传感器3字符串 = v)
-        AddWarnGroup(body, L("燃油泵控制", "Fuel Pump Control"), 493, "(%)")
+        AddGroup(Me, Pick("燃油泵控制", "Fuel Pump Control"), Check(493), Num(494), Num(495), Num(496))
     End Sub
 
 End Class

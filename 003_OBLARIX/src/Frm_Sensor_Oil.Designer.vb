@@ -25,6 +25,7 @@ Partial Class Frm_Sensor_Oil
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(760, 560)
         Me.Name = "Frm_Sensor_Oil"
         Me.Text = "Frm_Sensor_Oil"

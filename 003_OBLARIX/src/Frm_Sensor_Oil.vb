@@ -5,9 +5,8 @@
 ''' </summary>
 Public Class Frm_Sensor_Oil
 
-    Protected Overrides Sub BuildItems()
-        Dim body As FlowLayoutPanel = NewBody()
-        BuildSensor(body, 407, Pressure_C, Pressure_E, "(kPa)", False, True, False, True, _
+    Protected Overrides Sub BuildPage()
+        BuildSensor(Me, 407, Pressure_C, Pressure_E, False, True, False, True, _
                     Function() Config_string.传感器2字符串, Sub(v) Config_string.传感器2字符串 = v)
     End Sub
 

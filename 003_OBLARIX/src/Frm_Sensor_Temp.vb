@@ -5,12 +5,11 @@
 ''' </summary>
 Public Class Frm_Sensor_Temp
 
-    Protected Overrides Sub BuildItems()
-        Dim body As FlowLayoutPanel = NewBody()
-        BuildSensor(body, 356, Temperature_C, Temperature_E, "(℃)", True, False, True, False, _
+    Protected Overrides Sub BuildPage()
+        BuildSensor(Me, 356, Temperature_C, Temperature_E, True, False, True, False, _
                     Function() Config_string.传感器1字符串, Sub(v) Config_string.传感器1字符串 = v)
-        AddWarnGroup(body, L("加热控制", "Heater Control"), 399, "(℃)")
-        AddWarnGroup(body, L("冷却控制", "Cooler Control"), 403, "(℃)")
+        AddGroup(Me, Pick("加热控制", "Heater Control"), Check(399), Num(400), Num(401), Num(402))
+        AddGroup(Me, Pick("冷却控制", "Cooler Control"), Check(403), Num(404), Num(405), Num(406))
     End Sub
 
 End Class
