@@ -62,4 +62,35 @@ Public Class Cfg2Page
         AfterLoad()
     End Sub
 
+    ''' <summary>
+    ''' The groups wrap left to right across the page (scrolling when they don't fit) instead of
+    ''' one tall column: Mono leaves a page much taller than the window partly unpainted. The
+    ''' page then takes the window's size (maximized) rather than its content's (AutoSize).
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        AutoSize = False
+        WrapFlow(Me)
+    End Sub
+
+    Protected Shared Sub WrapFlow(ByVal parent As Control)
+        Dim flow As FlowLayoutPanel = TryCast(parent.Controls("ConfigFlow"), FlowLayoutPanel)
+        If flow Is Nothing Then Exit Sub
+        flow.AutoSize = False
+        flow.FlowDirection = FlowDirection.LeftToRight
+        flow.WrapContents = True
+        flow.AutoScroll = True
+        flow.Dock = DockStyle.Fill
+    End Sub
+
+    ''' <summary>
+    ''' Numbers are shown left-aligned: under Mono a right-aligned NumericUpDown draws its text
+    ''' under the up/down buttons.
+    ''' </summary>
+    Protected Overrides Function NewControl(ByVal it As ConfigItem) As Control
+        Dim c As Control = MyBase.NewControl(it)
+        If TypeOf c Is NumericUpDown Then CType(c, NumericUpDown).TextAlign = HorizontalAlignment.Left
+        Return c
+    End Function
+
 End Class

@@ -20,10 +20,7 @@ Partial Class Frm_Sensor1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.GroupBox1.AutoSize = True
-        Me.GroupBox1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.GroupBox1.Location = New System.Drawing.Point(3, 3)
-        Me.GroupBox1.Padding = New System.Windows.Forms.Padding(6, 20, 6, 6)
+        Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Text = "GroupBox1"
         Me.Controls.Add(Me.GroupBox1)

@@ -22,7 +22,7 @@ Public Class Frm_Sensor1
             BuildSensor(GroupBox1, 497, Nothing, Nothing, True, True, True, True, _
                         Function() Config_string.传感器4字符串, Sub(v) Config_string.传感器4字符串 = v)
         End If
-        GroupBox1.Controls("ConfigFlow").Location = New Point(6, 20)
+        WrapFlow(GroupBox1)
     End Sub
 
 End Class
