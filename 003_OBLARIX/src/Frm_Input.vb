@@ -70,13 +70,13 @@ Public Class Frm_Input
             Dim b As Integer = HGM7200_PY10 + CInt([Enum].Parse(GetType(HGM7200_Config_Input), "开关量输入口" & n & "设置"))
             Dim k As Integer = n
             AddHeader(t, Pick("输入口", "Input ") & n)
-            Dim fn As ComboBox = AddCell(t, IIf(dc, Choice(b, Input7110DC_C, Input7110DC_E), Choice(b, Input_C, Input_E)), 220)
+            Dim fn As ComboBox = AddCell(t, IIf(dc, Choice(b, Input7110DC_C, Input7110DC_E), Choice(b, Input_C, Input_E)), 170)
             FunctionBox.Add(fn)
-            AddCell(t, Choice(b + 1, InputAv_C, InputAv_E), 110)
-            Dim user() As Control = {AddCell(t, Choice(b + 2, InputRanage_C, InputRanage_E), 130), _
-                                     AddCell(t, Choice(b + 3, Action_C, Action_E), 100), _
-                                     AddCell(t, Num(b + 4, 1), 80), _
-                                     AddCell(t, TextItem(Function() InputName(k), Sub(v) SetInputName(k, v), 20), 150)}
+            AddCell(t, Choice(b + 1, InputAv_C, InputAv_E), 90)
+            Dim user() As Control = {AddCell(t, Choice(b + 2, InputRanage_C, InputRanage_E), 110), _
+                                     AddCell(t, Choice(b + 3, Action_C, Action_E), 90), _
+                                     AddCell(t, Num(b + 4, 1), 60), _
+                                     AddCell(t, TextItem(Function() InputName(k), Sub(v) SetInputName(k, v), 20), 110)}
             UserItems.Add(user)
             NameBox.Add(user(3))
             AddHandler fn.SelectedIndexChanged, Sub() ShowUserItems(fn, user)
