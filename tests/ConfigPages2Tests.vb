@@ -208,6 +208,16 @@ Public Class ConfigPages2Tests
         Assert.Equal(54, CInt(IndataConfig(923)))
         Assert.Equal(1, CInt(IndataConfig(971)))
         Assert.Equal(Current_Curve_Type(1), page.CurveBox(1).Text)
+        page.OpenCurve(1)
+        Dim editor As Frm_Current_Curve = My.MyProject.Forms.Frm_Current_Curve
+        Assert.False(My.MyProject.Forms.FrmMain.Enabled)
+        Assert.True(editor.Visible)
+        Assert.Equal(1, CInt(Current_Curve_ID))
+        Assert.Equal(1, CInt(Current_ID))
+        Assert.Same(page.CurveBox(1), Curve_CommBox)
+        Assert.Equal("V", editor.Label1.Text)
+        editor.Close()
+        Assert.True(My.MyProject.Forms.FrmMain.Enabled)
     End Sub
 
     <Fact>
