@@ -73,6 +73,16 @@ Public Class ConfigPages1Tests
     End Sub
 
     <Fact>
+    Public Sub DcModelLeavesOutTheRowsPrintExcelDrops()
+        Dim page = Open(C_Type.HGM7110DC, "定时器设置")
+        Assert.Null(page.FindItem(32))
+        Assert.NotNull(page.FindItem(34))
+        page = Open(C_Type.HGM7110DC, "负载设置")
+        Assert.Null(page.FindItem(121))
+        Assert.Equal("分流器变比(/75mV)", page.FindItem(119).Name)
+    End Sub
+
+    <Fact>
     Public Sub EnginePage()
         Dim page = Open("HGM7220", "发动机选项")
         CheckStore(page, 73, 5, 5)

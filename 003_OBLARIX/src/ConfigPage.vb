@@ -214,7 +214,7 @@ Public Class ConfigPage
         Select Case it.Kind
             Case ItemKind.Number
                 Dim n As New NumericUpDown With {.DecimalPlaces = it.Scale, .Increment = 1D / Pow10(it.Scale),
-                                                 .Minimum = it.Min, .Maximum = it.Max, .Width = 100, .TextAlign = HorizontalAlignment.Right}
+                                                 .Minimum = it.Min, .Maximum = it.Max, .Width = 100}
                 Return n
             Case ItemKind.Choice
                 Dim c As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 240}

@@ -2,6 +2,7 @@
 ''' Engine options page: IndataConfig 39-44 (type, teeth, rated and on-load speed, speed signal
 ''' loss), 72-76 (crank attempts and crank disconnect conditions) and 78 (idle speed). 77 is
 ''' reserved; speed protection (45-58), battery (59-71) and ECU (79) have their own pages.
+''' HGM7110-DC has no oil pressure crank disconnect (76: PrintExcel clears that cell for it).
 ''' </summary>
 Public Class Frm_Engine
 
@@ -17,7 +18,7 @@ Public Class Frm_Engine
                  Choice(73, Startup_C, Startup_E),
                  Num(74, 0, 0, 200),
                  Num(75, 0, 0, 200),
-                 Num(76, 0, 0, 1000),
+                 Num(76, 0, 0, 1000).When(Function() InitValue(0) <> C_Type.HGM7110DC),
                  Num(78, 0, 0, 6000))
     End Sub
 End Class
