@@ -137,6 +137,7 @@ Public Class MenuTests
                    ' no page open: the values below are the configuration in memory
                    fr.Close()
                    fr = New Form()
+                   Ui.Pump(300) ' what earlier tests left queued runs before the values are set
                    Dim rnd As New Random(model.GetHashCode())
                    Dim slots As List(Of Integer) = NumberSlots()
                    For Each i As Integer In slots
@@ -148,7 +149,6 @@ Public Class MenuTests
                    Config_string.传感器1字符串 = "油温"
                    Config_string.开关量输入口12显示字符串 = "Door-Open"
                    Config_string.维护报警显示字符串 = "保养时间到"
-                   Dim saved As UInt16() = CType(IndataConfig.Clone(), UInt16())
                    Dim savedV86 As UInt16() = CType(IndataConfig_V86.Clone(), UInt16())
                    Dim file As String = TempFile(model & ".hgm")
 
@@ -190,14 +190,24 @@ Public Class MenuTests
                    End Using
                    Assert.Equal(model, InitValue(0))
                    Assert.True(ModuleItem(main, model).Checked)
-                   For Each i As Integer In slots
-                       Assert.True(saved(i) = IndataConfig(i), "slot " & i & ": " & saved(i) & " <> " & IndataConfig(i))
-                   Next
                    Assert.Equal(savedV86, IndataConfig_V86)
                    Assert.Equal("油温", Config_string.传感器1字符串)
                    Assert.Equal("Door-Open", Config_string.开关量输入口12显示字符串)
                    Assert.Equal("保养时间到", Config_string.维护报警显示字符串)
-                   Assert.Equal(file, main.ToolStripTextBox4.Text)
+                   ' Saved again, the opened values make the same file (the memory was all 7 before
+                   ' Open). The file, not a copy of the memory taken before Save As, is compared: a
+                   ' page that an earlier test (another thread's window) left may store into the
+                   ' configuration while the dialogs run.
+                   Dim again As String = TempFile(model & "-again.hgm")
+                   Using d As New DialogDriver()
+                       d.File(again).Message(DialogResult.OK)
+                       main.另存为ToolStripMenuItem.PerformClick()
+                       Assert.Equal(0, d.Pending)
+                   End Using
+                   Dim linesAgain As String() = IO.File.ReadAllLines(again)
+                   linesAgain(0) = lines(0)
+                   Assert.Equal(IO.File.ReadAllLines(file).Skip(1), linesAgain.Skip(1))
+                   Assert.Equal(again, main.ToolStripTextBox4.Text)
                End Sub)
     End Sub
 
@@ -546,23 +556,19 @@ End Class
 ''' waits on a queue, not on X events, so it takes no events from other tests' windows.
 ''' </summary>
 ''' <summary>
-''' After the last test of the class, disposes the windows the tests made (on their thread), so no
-''' finalizer of theirs runs when the tests' application domain unloads (Mono's ToolStripComboBox
-''' finalizer throws there).
+''' After the last test of the class: the tests' main window is hidden and no page of it stays the
+''' program's open page (fr), so later tests (other threads' windows) start as the program does.
 ''' </summary>
 Public NotInheritable Class MainWindowDisposer
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui.Run(Sub()
-                   Dim forms As New List(Of Form)
-                   For Each f As Form In Application.OpenForms
-                       forms.Add(f)
-                   Next
-                   For Each f As Form In forms
-                       If TypeOf f Is FrmMain Then f.Dispose()
-                   Next
-                   My.MyProject.Forms.FrmMain = Nothing
+                   Dim main As FrmMain = Ui.Main()
+                   main.中文ToolStripMenuItem.PerformClick()
+                   fr.Close()
+                   fr = New Form()
+                   main.Hide()
                End Sub)
     End Sub
 
@@ -626,6 +632,9 @@ Public NotInheritable Class Ui
         ' No link is tested through this: the main loop (TmrMain) stays still, so no message of a
         ' link (e.g. "read the configuration?") comes up in the middle of a test.
         frm.TmrMain.Stop()
+        ' The open page (fr) may be a page of another test's main window, on another thread: not
+        ' this window's to close (its handlers would store that page into the configuration).
+        If fr.MdiParent IsNot frm Then fr = New Form()
         Return frm
     End Function
 
