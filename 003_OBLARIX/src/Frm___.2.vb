@@ -70,9 +70,9 @@ Public Class Frm_面板
                     ' replaces eight separate dots.
                     If Hzk(c, n) = 0 Or Hzk(c, n) = 255 Then  '检测到一整列都是0则画一整列，速度最快
                         If n < 12 Then
-                            myLocation = New Point((m Mod 22 * 6 + n) * 2.4, (m \ 22 * 16) * 2.6)
+                            myLocation = New Point(((m Mod 22) * 6 + n) * 2.4, ((m \ 22) * 16) * 2.6)
                         Else
-                            myLocation = New Point((m Mod 22 * 6 + (n - 12)) * 2.4, (m \ 22 * 16 + 8) * 2.6)
+                            myLocation = New Point(((m Mod 22) * 6 + (n - 12)) * 2.4, ((m \ 22) * 16 + 8) * 2.6)
                         End If
                         ' The run is 3 wide and 21 tall. Eight dots at a 2.6 pitch span 7 * 2.6 +
                         ' 3 = 21.2 pixels, so this matches the dot-by-dot result.
@@ -85,9 +85,9 @@ Public Class Frm_面板
                     Else '如果没有，则一位一位地查找
                         For i = 0 To 7
                             If n < 12 Then
-                                myLocation = New Point((m Mod 22 * 6 + n) * 2.4, (m \ 22 * 16 + i) * 2.6)
+                                myLocation = New Point(((m Mod 22) * 6 + n) * 2.4, ((m \ 22) * 16 + i) * 2.6)
                             Else
-                                myLocation = New Point((m Mod 22 * 6 + (n - 12)) * 2.4, (m \ 22 * 16 + (i + 8)) * 2.6)
+                                myLocation = New Point(((m Mod 22) * 6 + (n - 12)) * 2.4, ((m \ 22) * 16 + (i + 8)) * 2.6)
                             End If
                             myRect = New Rectangle(myLocation, mySize)
                             ' Bit i, counted from the least significant bit, lights dot row i. Bit
@@ -108,9 +108,9 @@ Public Class Frm_面板
                 For n = 0 To 23
                     If Tzk(c, n) = 0 Or Tzk(c, n) = 255 Then
                         If n < 12 Then
-                            myLocation = New Point((m Mod 22 * 6 + n) * 2.4, (m \ 22 * 16) * 2.6)
+                            myLocation = New Point(((m Mod 22) * 6 + n) * 2.4, ((m \ 22) * 16) * 2.6)
                         Else
-                            myLocation = New Point((m Mod 22 * 6 + (n - 12)) * 2.4, (m \ 22 * 16 + 8) * 2.6)
+                            myLocation = New Point(((m Mod 22) * 6 + (n - 12)) * 2.4, ((m \ 22) * 16 + 8) * 2.6)
                         End If
                         myRect = New Rectangle(myLocation, New Size(mySize.Width, mySize.Height * 7))
                         If Tzk(c, n) = 0 Then
@@ -122,9 +122,9 @@ Public Class Frm_面板
                     Else
                         For i = 0 To 7
                             If n < 12 Then
-                                myLocation = New Point((m Mod 22 * 6 + n) * 2.4, (m \ 22 * 16 + i) * 2.6)
+                                myLocation = New Point(((m Mod 22) * 6 + n) * 2.4, ((m \ 22) * 16 + i) * 2.6)
                             Else
-                                myLocation = New Point((m Mod 22 * 6 + (n - 12)) * 2.4, (m \ 22 * 16 + (i + 8)) * 2.6)
+                                myLocation = New Point(((m Mod 22) * 6 + (n - 12)) * 2.4, ((m \ 22) * 16 + (i + 8)) * 2.6)
                             End If
                             myRect = New Rectangle(myLocation, mySize)
                             If ((Tzk(c, n) >> (i And 7)) And 1) > 0 Then
@@ -143,7 +143,7 @@ Public Class Frm_面板
                 ' 5 * 3 = 15 wide, covering 6 * 2.4 = 14.4, and 15 * 3 = 45 tall, covering 16 *
                 ' 2.6 = 41.6.
                 If c = &H20 Then ' 空格
-                    myLocation = New Point(m Mod 22 * 6 * 2.4, (m \ 22 * 16) * 2.6)
+                    myLocation = New Point((m Mod 22) * 6 * 2.4, ((m \ 22) * 16) * 2.6)
                     myRect = New Rectangle(myLocation, New Size(mySize.Width * 5, mySize.Height * 15))
                     gr.FillRectangle(LcdBackColor, myRect)
                     GoTo Next_  '跳出此次循环
@@ -153,9 +153,9 @@ Public Class Frm_面板
                 For n = 0 To 11
                     If Ezk(c, n) = 0 Or Ezk(c, n) = 255 Then
                         If n < 6 Then
-                            myLocation = New Point((m Mod 22 * 6 + n) * 2.4, (m \ 22 * 16) * 2.6)
+                            myLocation = New Point(((m Mod 22) * 6 + n) * 2.4, ((m \ 22) * 16) * 2.6)
                         Else
-                            myLocation = New Point((m Mod 22 * 6 + (n - 6)) * 2.4, (m \ 22 * 16 + 8) * 2.6)
+                            myLocation = New Point(((m Mod 22) * 6 + (n - 6)) * 2.4, ((m \ 22) * 16 + 8) * 2.6)
                         End If
                         myRect = New Rectangle(myLocation, New Size(mySize.Width, mySize.Height * 7))
                         If Ezk(c, n) = 0 Then
@@ -166,9 +166,9 @@ Public Class Frm_面板
                     Else
                         For i = 0 To 7
                             If n < 6 Then
-                                myLocation = New Point((m Mod 22 * 6 + n) * 2.4, (m \ 22 * 16 + i) * 2.6)
+                                myLocation = New Point(((m Mod 22) * 6 + n) * 2.4, ((m \ 22) * 16 + i) * 2.6)
                             Else
-                                myLocation = New Point((m Mod 22 * 6 + (n - 6)) * 2.4, (m \ 22 * 16 + (i + 8)) * 2.6)
+                                myLocation = New Point(((m Mod 22) * 6 + (n - 6)) * 2.4, ((m \ 22) * 16 + (i + 8)) * 2.6)
                             End If
                             myRect = New Rectangle(myLocation, mySize)
                             If ((Ezk(c, n) >> (i And 7)) And 1) > 0 Then
