@@ -32,6 +32,8 @@ Public Class Frm_Event
             Label3.Text = "Hardware Version"
             Label4.Text = "Issue Date"
         End If
+        ' Type 7100 keeps no event log: its node is "模块信息" (module information) only.
+        GroupBox1.Visible = (RealTimeData(170) <> 7100)
         ShowModuleInfo()
         TmrDisplay.Enabled = True
     End Sub
