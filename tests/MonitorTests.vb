@@ -24,7 +24,10 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub FontsHGivesTheLcdAReadableAsciiTable()
-        ReadWords()
+        ' The program reads fonts.h once (Works, at the main form's load); its glyph counters run
+        ' on from there, so a second read would fill nothing.
+        If Si = 0 Then ReadWords()
+        Assert.Equal(128, CInt(Si))
         ' "A" (5x7 columns 7E 11 11 11 7E) with its rows doubled on the 6x16 cell: the first
         ' column lights rows 3 to 14, bytes 0 (top half) and 6 (bottom half).
         Assert.Equal(&HF8, CInt(Ezk(&H41, 0)))
@@ -160,11 +163,12 @@ Public Class MonitorTests
     <Fact>
     Public Sub DataCalibrationWritesOnlyChangedCoefficientsAndTheMode()
         Live()
-        ReDim JZSJData(56)
-        For i As Integer = 1 To 56 : JZSJData(i) = 1000 : Next
         Dim f As New Frm_Calibrate_VoltCurrent
         f.Show()
         Assert.True(ComCmd.ReadJZData)
+        ' What step 10 leaves after its read.
+        ReDim JZSJData(56)
+        For i As Integer = 1 To 56 : JZSJData(i) = 1000 : Next
         Invoke(f, "TmrDisplay_Tick")
         Assert.Equal("1000", f.DataGridView1.Rows(12).Cells(1).Value)
         f.DataGridView1.Rows(12).Cells(2).Value = "1012"

@@ -35,6 +35,8 @@ Public Class Frm_Calibrate_VoltCurrent
             DataGridView1.Rows.Add(name, "", "")
         Next
         Filled = False
+        ' Dropped so the grid waits for step 10's read instead of showing the start-up zeros.
+        JZSJData = Nothing
         ComCmd.ReadJZData = True
         TmrDisplay.Enabled = True
     End Sub
