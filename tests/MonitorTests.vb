@@ -11,6 +11,11 @@ Public Class MonitorTests
         target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, New Object() {target, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Raises a control's Click as a user's click does, without showing its form.</summary>
+    Private Shared Sub Click(ByVal c As Control)
+        c.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
     Private Shared Function Red(ByVal pb As PictureBox) As Boolean
         Return CType(pb.Image, System.Drawing.Bitmap).GetPixel(8, 8).R > 200
     End Function
@@ -45,6 +50,7 @@ Public Class MonitorTests
         Assert.True(Red(pb))
         LedDisplayN(pb, 43, 3)
         Assert.False(Red(pb))
+        pb.Dispose()
         ' Word 0 bit 9 is the auto mode, the LED above the Auto key.
         BitData(0) = 1 << 9
         Assert.True(BitDataN(0, 9))
@@ -58,7 +64,7 @@ Public Class MonitorTests
         Dim codes() As Integer = {1, 2, 4, 5, 8, 12, 9, 13}
         For k As Integer = 0 To keys.Length - 1
             ComCmd.RemoteControl = 0
-            keys(k).GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(keys(k), New Object() {EventArgs.Empty})
+            Click(keys(k))
             Assert.Equal(codes(k), CInt(ComCmd.RemoteControl))
         Next
         ComCmd.RemoteControl = 0
@@ -83,10 +89,10 @@ Public Class MonitorTests
         Dim f As New Frm_实时1
         Dim onOff() As Button = {f.Button5, f.Button6}
         ComCmd.RemoteControl = 0 : RemoteContorlFlag = 1
-        f.Button5.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Button5, New Object() {EventArgs.Empty})
+        Click(f.Button5)
         Assert.Equal(23, CInt(ComCmd.RemoteControl))
         Assert.Equal(1, CInt(RemoteContorlFlag))
-        f.Button6.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Button6, New Object() {EventArgs.Empty})
+        Click(f.Button6)
         Assert.Equal(23, CInt(ComCmd.RemoteControl))
         Assert.Equal(0, CInt(RemoteContorlFlag))
         ComCmd.RemoteControl = 0 : RemoteContorlFlag = 1
@@ -102,14 +108,14 @@ Public Class MonitorTests
         RealTimeData(HGM7200_JianKong.总有功功率低) = 530
         RealTimeData(HGM7200_JianKong.平均功率因数) = 90
         Dim f As New Frm_实时
-        f.Show()
+        Invoke(f, "Frm_实时_Load")
         ' Each group box holds a name label and a value label per reading.
         Assert.Equal("市电频率", f.GroupBox1.Controls(12).Text)
         Assert.Equal("50.00 Hz", f.GroupBox1.Controls(13).Text)
         Assert.Equal("85.0 A", f.GroupBox3.Controls(1).Text)
         Assert.Equal("53.0 kW", f.GroupBox4.Controls(7).Text)
         Assert.Equal("0.90", f.GroupBox5.Controls(7).Text)
-        f.Close()
+        f.Dispose()
     End Sub
 
     <Fact>
@@ -135,7 +141,7 @@ Public Class MonitorTests
     Public Sub EventLogButtonsSetReadAndClear()
         Dim f As New Frm_Event
         ComCmd.ReadEventLog = False
-        f.Button1.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Button1, New Object() {EventArgs.Empty})
+        Click(f.Button1)
         Assert.True(ComCmd.ReadEventLog)
         ComCmd.ReadEventLog = False
         f.Dispose()
@@ -145,26 +151,26 @@ Public Class MonitorTests
     Public Sub DateTimeWriteHandsTheClockToStep11()
         Live()
         Dim f As New Frm_Calibrate_DateTime
-        f.Show()
+        Invoke(f, "Frm_Calibrate_DateTime_Load")
         f.DateTimePicker1.Value = New Date(2025, 3, 4, 5, 6, 7)
-        f.Button2.PerformClick()
+        Click(f.Button2)
         Assert.Equal(New UInt16() {25, 3, 4, 2, 5, 6, 7}, JZDataBuf)
         Assert.Equal(CUInt(&H10000 + 47 + 178), ComCmd.WriteJZData)
         ' Energy in tenths, two words each, low word first.
         f.NumericUpDown4.Value = 98765.4D
-        f.Button3.PerformClick()
+        Click(f.Button3)
         Assert.Equal(CUInt(&H10000 + 47 + 156), ComCmd.WriteJZData)
         Assert.Equal(987654 And &HFFFF, CInt(JZDataBuf(0)))
         Assert.Equal(987654 >> 16, CInt(JZDataBuf(1)))
         ComCmd.WriteJZData = 0
-        f.Close()
+        f.Dispose()
     End Sub
 
     <Fact>
     Public Sub DataCalibrationWritesOnlyChangedCoefficientsAndTheMode()
         Live()
         Dim f As New Frm_Calibrate_VoltCurrent
-        f.Show()
+        Invoke(f, "Frm_Calibrate_VoltCurrent_Load")
         Assert.True(ComCmd.ReadJZData)
         ' What step 10 leaves after its read.
         ReDim JZSJData(56)
@@ -172,18 +178,19 @@ Public Class MonitorTests
         Invoke(f, "TmrDisplay_Tick")
         Assert.Equal("1000", f.DataGridView1.Rows(12).Cells(1).Value)
         f.DataGridView1.Rows(12).Cells(2).Value = "1012"
-        f.Button1.PerformClick()
+        Click(f.Button1)
         Assert.Equal(CUInt(&H10000 + 9000), ComCmd.WriteJZData)
         Assert.Equal(&HFFFF, CInt(JZDataBuf(0)))
         Assert.Equal(1012, CInt(JZDataBuf(13)))
         Assert.Equal(&HFFFF, CInt(JZDataBuf(14)))
         ' Calibration mode: word 0 = 1, and step 10 leaves the choice alone until it is written.
-        f.RadioButton1.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.RadioButton1, New Object() {EventArgs.Empty})
+        Click(f.RadioButton1)
         Assert.Equal(New UInt16() {1}, JZDataBuf)
         Assert.True(ControlTypeFlag)
         ComCmd.WriteJZData = 0 : ControlTypeFlag = False
-        f.Close()
+        f.GetType().GetMethod("Frm_Calibrate_VoltCurrent_FormClosed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {f, New FormClosedEventArgs(CloseReason.UserClosing)})
         Assert.False(ComCmd.ReadJZData)
+        f.Dispose()
     End Sub
 
     <Fact>
@@ -192,10 +199,10 @@ Public Class MonitorTests
         RealTimeData(HGM7200_JianKong.蓄电池组A电压) = 538
         RealTimeData(HGM7200_JianKong.负载电流) = 125
         Dim f As New Frm_Pile
-        f.Show()
+        Invoke(f, "Frm_Pile_Load")
         Assert.Equal("53.8 V", f.ValueLabels(0).Text)
         Assert.Equal("12.5 A", f.ValueLabels(6).Text)
-        f.Close()
+        f.Dispose()
     End Sub
 
 End Class
