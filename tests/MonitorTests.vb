@@ -85,6 +85,24 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub GeneratorStatusListsTheSetAlarmBits()
+        Live()
+        InitValue(1) = "0"
+        Initial_Value.HGM_Action_Init()
+        Initial_Value.AlarmName()
+        ' Alarm bit j is word j \ 16 + 1, bit j Mod 16, named by action 16 + j and listed by its
+        ' ActionType (0 = shutdown, ListBox1).
+        BitData(1) = 3
+        Dim f As New Frm_实时1
+        f.AlarmsDisplay()
+        Assert.Equal(2, f.ListBox1.Items.Count)
+        Assert.Equal(GetActionName(16), f.ListBox1.Items(0))
+        Assert.Equal(GetActionName(17), f.ListBox1.Items(1))
+        Assert.Equal("停机报警 (2)", f.Label43.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub GeneratorStatusButtonsSwitchRemoteOutputs()
         Dim f As New Frm_实时1
         Dim onOff() As Button = {f.Button5, f.Button6}

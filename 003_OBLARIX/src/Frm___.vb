@@ -1,7 +1,7 @@
 Partial Public Class Frm_实时1
     Inherits System.Windows.Forms.Form
 
-    Public ActionStr(,) As String
+    Public ActionStr(5, 50) As String
 
     Friend WithEvents ListBox5 As System.Windows.Forms.ListBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
