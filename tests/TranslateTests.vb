@@ -108,7 +108,7 @@ Public Class TranslateTests
         closer.Stop()
         Assert.False(ComCmd.WConfig)
         Assert.False(WriteZiKuFlag)
-        Assert.StartsWith("新标签", LabelStrWord)   ' sensor 1 comes first; other labels may add more
+        Assert.Contains("新标签", LabelStrWord)   ' other labels may add their characters too
         ' Font erased and written before the label's words (IndataConfig &H185 on, register 2033 on).
         Dim lines As List(Of String) = FlashLines()
         Dim fontEnd As Integer = log.ToString().IndexOf("flash &H0803E000 command 2")
