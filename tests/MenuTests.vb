@@ -511,16 +511,10 @@ Public Class MenuTests
     Public Sub SystemToolOpensTheTranslateWindow()
         Ui.Run(Sub()
                    Dim main As FrmMain = Ui.Main()
-                   Dim seen As Boolean = False
-                   Using d As New DialogDriver()
-                       d.Window(Of Frm_Translate)(Sub(f)
-                                                     seen = True
-                                                     f.Close()
-                                                 End Sub)
-                       main.系统工具TToolStripMenuItem.PerformClick()
-                       Assert.Equal(0, d.Pending)
-                   End Using
-                   Assert.True(seen)
+                   main.系统工具TToolStripMenuItem.PerformClick()
+                   Dim f As Frm_Translate = My.MyProject.Forms.Frm_Translate
+                   Assert.True(f.Visible)
+                   f.Close()
                End Sub)
     End Sub
 

@@ -635,11 +635,11 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' 系统工具: the window that writes the controller's menu language to the module. Modal like the
-    ''' other tool windows; the main loop (TmrMain) keeps running while it is open.
+    ''' 系统工具: the window that writes the controller's menu language to the module. Not modal: its
+    ''' write runs in the main loop's steps 12-14 (TmrMain), which a modal loop would hold up.
     ''' </summary>
     Private Sub 系统工具TToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 系统工具TToolStripMenuItem.Click
-        Frm_Translate.ShowDialog()
+        Frm_Translate.Show()
     End Sub
 
     Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在线更新ToolStripMenuItem.Click
