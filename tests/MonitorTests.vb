@@ -42,6 +42,26 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub PanelDisabledByTheLinkDownClosesWhenAnotherNodeIsChosen()
+        My.MySettings.Default.ModName = "HGM7220"
+        My.MySettings.Default.Update = "0"
+        My.MySettings.Default.Languange = "0"
+        My.MyProject.Forms.Frm_UpDate.Show()
+        Dim main As FrmMain = My.MyProject.Forms.FrmMain
+        main.TmrMain.Enabled = False
+        main.TreeViewEvents("模拟显示")
+        Dim panel As Form = fr
+        Com_Err = True
+        Invoke(panel, "TmrDisplay_Tick")
+        Assert.False(panel.Enabled)
+        main.TreeView1.SelectedNode = main.TreeView1.Nodes(0).Nodes(0)
+        Com_Err = False
+        Assert.True(panel.IsDisposed)
+        Assert.NotSame(panel, fr)
+        Assert.True(fr.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub LedFollowsItsStatusBit()
         Live()
         Dim pb As New PictureBox

@@ -175,7 +175,10 @@ Partial Public Class FrmMain
     End Sub
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
         If TreeClearing Then Exit Sub
-        ' The open section form is closed before the newly selected node is handled.
+        ' The open section form is closed before the newly selected node is handled. Mono does not
+        ' close a disabled form (the panel disables itself while the link is down), so it is enabled
+        ' first.
+        fr.Enabled = True
         fr.Close()
         Select Case e.Node.Text
             ' Both the Chinese and English node texts are matched, so this works in either

@@ -418,6 +418,7 @@ Partial Public Class FrmMain
             ' The current child form is closed before the language changes. Only the calibration
             ' form is reopened, with a title in the new language. The first branch is
             ' intentionally empty.
+            fr.Enabled = True
             fr.Close()
             TreeLanguage()
             changeLanguage("zh-CN", Me)
@@ -453,6 +454,7 @@ Partial Public Class FrmMain
                 changeLanguage("en-US", Me)
                 Exit Sub
             End If
+            fr.Enabled = True
             fr.Close()
             TreeLanguage()
             changeLanguage("en-US", Me)
