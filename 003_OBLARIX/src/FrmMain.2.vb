@@ -173,13 +173,26 @@ Partial Public Class FrmMain
     Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
-    Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        If TreeClearing Then Exit Sub
-        ' The open section form is closed before the newly selected node is handled. Mono does not
-        ' close a disabled form (the panel disables itself while the link is down), so it is enabled
-        ' first.
+    ''' <summary>
+    ''' Closes the open section form fr. Mono does not close a disabled form (the panel disables
+    ''' itself while the link is down, and its timer would go on disabling the next page), so it is
+    ''' enabled first.
+    ''' </summary>
+    Private Sub ClosePage()
         fr.Enabled = True
         fr.Close()
+    End Sub
+
+    ''' <summary>
+    ''' AutoSize for a section form shown maximized in this MDI window. Under Mono AutoSize on such a
+    ''' child resizes it in an endless loop, so it is off there.
+    ''' </summary>
+    Private Shared ReadOnly PageAutoSize As Boolean = Type.GetType("Mono.Runtime") Is Nothing
+
+    Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        If TreeClearing Then Exit Sub
+        ' The open section form is closed before the newly selected node is handled.
+        ClosePage()
         Select Case e.Node.Text
             ' Both the Chinese and English node texts are matched, so this works in either
             ' language. Only the chosen top-level section stays expanded. Three root nodes must

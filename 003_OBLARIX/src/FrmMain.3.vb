@@ -218,7 +218,7 @@ Partial Public Class FrmMain
         fr.Text = TextStr
         Label1.Text = TextStr
         fr.AutoScroll = True
-        fr.AutoSize = Type.GetType("Mono.Runtime") Is Nothing ' Mono: AutoSize with a maximized MDI child resizes in an endless loop
+        fr.AutoSize = PageAutoSize
         fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         ' MdiParent must be set before Show so the form opens inside this window. Without a
         ' control box and maximized, it fills the client area with no buttons of its own.

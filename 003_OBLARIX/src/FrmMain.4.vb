@@ -418,8 +418,7 @@ Partial Public Class FrmMain
             ' The current child form is closed before the language changes. Only the calibration
             ' form is reopened, with a title in the new language. The first branch is
             ' intentionally empty.
-            fr.Enabled = True
-            fr.Close()
+            ClosePage()
             TreeLanguage()
             changeLanguage("zh-CN", Me)
             If Not fr.Name = "Frm_Calibrate_VoltCurrent" And Not fr.Name = "Frm_About" Then
@@ -429,7 +428,7 @@ Partial Public Class FrmMain
                 Label1.Text = "数据校准"
                 Me.Text = InitValue(0)
                 fr.AutoScroll = True '可出现滚动条
-                fr.AutoSize = Type.GetType("Mono.Runtime") Is Nothing ' Mono: AutoSize with a maximized MDI child resizes in an endless loop
+                fr.AutoSize = PageAutoSize
                 fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '默认只改变大小
                 fr.MdiParent = Me
                 fr.ControlBox = False
@@ -454,8 +453,7 @@ Partial Public Class FrmMain
                 changeLanguage("en-US", Me)
                 Exit Sub
             End If
-            fr.Enabled = True
-            fr.Close()
+            ClosePage()
             TreeLanguage()
             changeLanguage("en-US", Me)
             If Not fr.Name = "Frm_Calibrate_VoltCurrent" And Not fr.Name = "Frm_About" Then
@@ -465,7 +463,7 @@ Partial Public Class FrmMain
                 Label1.Text = "Data Adjust"
                 Me.Text = InitValue(0)
                 fr.AutoScroll = True '可出现滚动条
-                fr.AutoSize = Type.GetType("Mono.Runtime") Is Nothing ' Mono: AutoSize with a maximized MDI child resizes in an endless loop
+                fr.AutoSize = PageAutoSize
                 fr.AutoSizeMode = AutoSizeMode.GrowAndShrink '默认只改变大小
                 fr.MdiParent = Me
                 fr.ControlBox = False
