@@ -83,14 +83,4 @@ Public Class Cfg2Page
         flow.Dock = DockStyle.Fill
     End Sub
 
-    ''' <summary>
-    ''' Numbers are shown left-aligned: under Mono a right-aligned NumericUpDown draws its text
-    ''' under the up/down buttons.
-    ''' </summary>
-    Protected Overrides Function NewControl(ByVal it As ConfigItem) As Control
-        Dim c As Control = MyBase.NewControl(it)
-        If TypeOf c Is NumericUpDown Then CType(c, NumericUpDown).TextAlign = HorizontalAlignment.Left
-        Return c
-    End Function
-
 End Class
