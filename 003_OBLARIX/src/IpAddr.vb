@@ -10,11 +10,8 @@ Imports System.ComponentModel
 ''' The inner controls have names of their own (IpPart1..4, IpDot1..3), so resources applied to
 ''' the form's controls by name (LanguageHelper) do not reach them.
 ''' </summary>
-<DefaultEvent("IpAddressChanged"), DefaultProperty("IpAddress")>
+<DefaultProperty("IpAddress")>
 Public Class IpAddr
-
-    ''' <summary>Raised when any part changes, by typing or by a property.</summary>
-    Public Event IpAddressChanged As EventHandler
 
     Private _updating As Boolean
 
@@ -102,22 +99,17 @@ Public Class IpAddr
         Set(value As String)
             If String.IsNullOrEmpty(value) Then Exit Property
             Dim parts As String() = value.Trim().Split("."c)
-            Dim changed As Boolean = False
             _updating = True
             Try
                 For i As Integer = 0 To Math.Min(parts.Length, 4) - 1
                     Dim n As Integer
                     If Integer.TryParse(parts(i).Trim(), n) AndAlso n >= 0 AndAlso n <= 255 Then
-                        If Boxes()(i).Text <> n.ToString() Then
-                            Boxes()(i).Text = n.ToString()
-                            changed = True
-                        End If
+                        Boxes()(i).Text = n.ToString()
                     End If
                 Next
             Finally
                 _updating = False
             End Try
-            If changed Then OnIpAddressChanged(EventArgs.Empty)
         End Set
     End Property
 
@@ -128,19 +120,12 @@ Public Class IpAddr
     End Function
 
     Private Sub SetPart(index As Integer, value As Byte)
-        Dim box As TextBox = Boxes()(index)
-        If box.Text = value.ToString() Then Exit Sub
         _updating = True
         Try
-            box.Text = value.ToString()
+            Boxes()(index).Text = value.ToString()
         Finally
             _updating = False
         End Try
-        OnIpAddressChanged(EventArgs.Empty)
-    End Sub
-
-    Protected Overridable Sub OnIpAddressChanged(e As EventArgs)
-        RaiseEvent IpAddressChanged(Me, e)
     End Sub
 
 #End Region
@@ -241,7 +226,6 @@ Public Class IpAddr
                 _updating = False
             End Try
         End If
-        OnIpAddressChanged(EventArgs.Empty)
         ' Three digits typed at the end: on to the next part.
         If box.Focused AndAlso box.TextLength = 3 AndAlso box.SelectionStart = 3 Then
             FocusPart(IndexOf(box) + 1, True)
