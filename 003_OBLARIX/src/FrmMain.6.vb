@@ -53,7 +53,7 @@ Partial Public Class FrmMain
         ' Any answer other than OK leaves the current configuration and tree unchanged.
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(ParaSet.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
         Dim tmpStr As String = ""
-        Fr.Close()
+        ClosePage()
         Dim temMenu As ToolStripMenuItem = sender
         ' The first seven characters of the menu item name are the model. For example,
         ' "HGM7110ToolStripMenuItem1" gives "HGM7110".
@@ -84,7 +84,7 @@ Partial Public Class FrmMain
     Private Sub HGM7220ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7210ToolStripMenuItem2.Click, HGM7220ToolStripMenuItem2.Click, HGM7210ToolStripMenuItem.Click, HGM7220ToolStripMenuItem.Click, HGM7211ToolStripMenuItem.Click, HGM7221ToolStripMenuItem.Click, HGM7211ToolStripMenuItem2.Click, HGM7221ToolStripMenuItem2.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(ParaSet.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
         Dim tmpStr As String = ""
-        Fr.Close()
+        ClosePage()
         Dim temMenu As ToolStripMenuItem = sender
         tmpStr = temMenu.Name.ToString.Substring(0, 7)
         Define.InitValue(0) = tmpStr
@@ -105,7 +105,7 @@ Partial Public Class FrmMain
 
     Private Sub HGM7110AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7110AToolStripMenuItem.Click, HGM7110AToolStripMenuItem1.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(ParaSet.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
-        Fr.Close()
+        ClosePage()
         ' "HGM7110A" has eight characters, so taking the first seven of a menu item name would
         ' drop the "A". That is why this model is set literally.
         Define.InitValue(0) = "HGM7110A"
@@ -124,7 +124,7 @@ Partial Public Class FrmMain
 
     Private Sub HGM7120AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7120AToolStripMenuItem.Click, HGM7120AToolStripMenuItem1.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(ParaSet.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
-        Fr.Close()
+        ClosePage()
         ' "HGM7120A" is set literally for the same reason, since seven characters would give
         ' "HGM7120".
         Define.InitValue(0) = "HGM7120A"
@@ -143,7 +143,7 @@ Partial Public Class FrmMain
 
     Private Sub HGM7110DCToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HGM7110DCToolStripMenuItem1.Click, HGM7110DCToolStripMenuItem.Click
         If MsgBox(Info(ParaSet.info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(ParaSet.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
-        Fr.Close()
+        ClosePage()
         ' The "-DC" suffix would also be lost to a seven-character cut.
         Define.InitValue(0) = "HGM7110-DC"
         IndataConfig_Init()
