@@ -41,7 +41,10 @@ Public Class UpdateTests
             InitValue(1) = "1"
             My.MySettings.Default.UpdateXmlUrl = "http://127.0.0.1:" & port & "/OBLARIX.xml"
             Dim f As New Frm_UpDate
-            Assert.Equal(Frm_UpDate.ReturnInfo.OK, f.ReadInformation())
+            ' Checked again and again in one session (Help > 在线更新): each check reaches the server.
+            For i As Integer = 1 To 3
+                Assert.Equal(Frm_UpDate.ReturnInfo.OK, f.ReadInformation())
+            Next
             Assert.Equal("V2.0.4.0", f.GetPara("VersionNumber"))
             Assert.Equal(0, CInt(f.ChkVersionType("2.0.3.0", f.GetPara("VersionNumber"))))
             Assert.Equal("V2.0.4.0_Changes", f.TreeView1.Nodes(0).Text)

@@ -56,6 +56,8 @@ Public Class Frm_Translate
             Exit Sub
         End If
         Button2.Enabled = False
+        FrmMain.ToolStripProgressBar1.Value = 0
+        FrmMain.ToolStripProgressBar1.Visible = True
         WriteMenuString()
         ' WriteFlashString reports the end and enables Button2.
         ReturnFlag = True

@@ -231,6 +231,7 @@ Public Class Frm_UpDate
             Exit Function
         Finally
             Client.Dispose()
+            If httpresponse IsNot Nothing Then httpresponse.Close()
         End Try
 
     End Function
