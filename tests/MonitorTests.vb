@@ -138,6 +138,18 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub GeneratorStatusShowsTotalsOfTwoWords()
+        Live()
+        InitValue(0) = "HGM7220" : InitValue(1) = "0"
+        ' kWh in tenths, high word at 157: 15 * 65536 + 4614 = 987654.
+        RealTimeData(157) = 15 : RealTimeData(156) = 4614
+        Dim f As New Frm_实时1
+        Invoke(f, "TmrDisplay_Tick")
+        Assert.Equal("98765.4", f.Label96.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub DataDisplayShowsReadingsWithUnits()
         Live()
         InitValue(1) = "0"

@@ -208,12 +208,12 @@ Partial Public Class Frm_实时1
                 ' The 32-bit total is split over two registers, with the high word at 125 and the
                 ' low word at 124. For example 1 and 500 give 65536 + 500 = 66036 L. The two top
                 ' 32-bit values get the same plus and hash markers used for the 16-bit readings.
-                If (RealTimeData(125) << 16) + RealTimeData(124) = 2147483647 Then
+                If (CLng(RealTimeData(125)) << 16) + RealTimeData(124) = 2147483647 Then
                     Label8.Text = "++++ L"
-                ElseIf (RealTimeData(125) << 16) + RealTimeData(124) = 2147483646 Then
+                ElseIf (CLng(RealTimeData(125)) << 16) + RealTimeData(124) = 2147483646 Then
                     Label8.Text = "#### L"
                 Else
-                    Label8.Text = (RealTimeData(125) << 16) + RealTimeData(124) & " L"
+                    Label8.Text = (CLng(RealTimeData(125)) << 16) + RealTimeData(124) & " L"
                 End If
                 If RealTimeData(132) = 32767 Then
                     Label70.Text = "++++°C,++++°F"
@@ -229,14 +229,14 @@ Partial Public Class Frm_实时1
                 Else
                     Label71.Text = RealTimeData(133) & "kPa," & Format(RealTimeData(133) / 100, "0.00") & "Bar," & Format(RealTimeData(133) * 0.145, "0.00") & "Psi"
                 End If
-                If (RealTimeData(135) << 16) + RealTimeData(134) = 2147483647 Then
+                If (CLng(RealTimeData(135)) << 16) + RealTimeData(134) = 2147483647 Then
                     Label65.Text = "++++ h"
-                ElseIf (RealTimeData(135) << 16) + RealTimeData(134) = 2147483646 Then
+                ElseIf (CLng(RealTimeData(135)) << 16) + RealTimeData(134) = 2147483646 Then
                     Label65.Text = "#### h"
                 Else
                     ' Hours are a 32-bit count of tenths from registers 135 (high) and 134 (low);
                     ' 0 and 12345 show as 1234.5 h.
-                    Label65.Text = Format(((RealTimeData(135) << 16) + RealTimeData(134)) / 10, "0.0") & " h"
+                    Label65.Text = Format(((CLng(RealTimeData(135)) << 16) + RealTimeData(134)) / 10, "0.0") & " h"
                 End If
                 If RealTimeData(224) = 32767 Then
                     Label67.Text = "+++%"
@@ -437,9 +437,9 @@ Partial Public Class Frm_实时1
             Label92.Text = RealTimeData(155)
             ' Each maintenance value is a 32-bit count of tenths, with the high word at the odd
             ' register; 0 and 25 show as 2.5.
-            Label96.Text = Format(((RealTimeData(157) << 16) + RealTimeData(156)) / 10, "0.0")
-            Label97.Text = Format(((RealTimeData(159) << 16) + RealTimeData(158)) / 10, "0.0")
-            Label99.Text = Format(((RealTimeData(161) << 16) + RealTimeData(160)) / 10, "0.0")
+            Label96.Text = Format(((CLng(RealTimeData(157)) << 16) + RealTimeData(156)) / 10, "0.0")
+            Label97.Text = Format(((CLng(RealTimeData(159)) << 16) + RealTimeData(158)) / 10, "0.0")
+            Label99.Text = Format(((CLng(RealTimeData(161)) << 16) + RealTimeData(160)) / 10, "0.0")
             ' The controller year is two digits with a "20" prefix, so only values 0 to 99 give a
             ' four-digit year. Each part is padded to two digits.
             Label118.Text = "20" & Format(RealTimeData(178), "00") & "-" & Format(RealTimeData(179), "00") & "-" & Format(RealTimeData(180), "00")
