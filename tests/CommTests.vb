@@ -225,6 +225,25 @@ Public Class CommTests
         Assert.Equal(12, _sim.GetRegister(&H4D9 + 3))
     End Sub
 
+    ''' <summary>An edit on the open page reaches the write although the confirmation box comes between.</summary>
+    <Fact>
+    Public Sub WriteRightAfterAnEditOnTheOpenPageSendsTheEdit()
+        Prepare()
+        _sim = New GensetController("HGM7220")
+        _sim.StartTcp(502)
+        _main.IpAddr1.IpAddress = "127.0.0.1"
+        ChooseLink("TCP/IP")
+        WaitConnected("HGM7220")
+        _main.ToolStripButton9.PerformClick()
+        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.读取配置完成)), 8), String.Join(" | ", _messages))
+        _main.TreeViewEvents("定时器设置")
+        DirectCast(fr, ConfigPage).FindItem(26).Control.Text = "21"    ' 1100 start delay, typed and taken by the box
+        _main.ToolStripButton8.PerformClick()
+        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.模块配置写入完成)), 8), String.Join(" | ", _messages))
+        Assert.Contains("reg 1100 = 21", _sim.Writes.Select(Function(w) w.ToString()))
+        fr.Close()
+    End Sub
+
     <Fact>
     Public Sub Hgm7110DcReadsAndWritesItsBatteryAndCurrentBlocksToo()
         Prepare(offerToRead:=True)

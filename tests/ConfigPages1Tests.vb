@@ -73,6 +73,19 @@ Public Class ConfigPages1Tests
     End Sub
 
     <Fact>
+    Public Sub TypedNumbersAreStoredWhenThePageIsLeftClampedToTheBox()
+        Open("HGM7220", "负载设置").Close()
+        IndataConfig(30) = 0 : IndataConfig(31) = 0
+        Dim page = Open("HGM7220", "定时器设置")
+        ' One key each into boxes showing 0, as the keyboard types it: into the text field, no spin.
+        page.FindItem(30).Control.Controls.OfType(Of TextBox)().Single().Text = "17"
+        page.FindItem(31).Control.Controls.OfType(Of TextBox)().Single().Text = "70000"
+        fr.Close()
+        Assert.Equal(17, CInt(IndataConfig(30)))
+        Assert.Equal(DirectCast(page.FindItem(31).Control, NumericUpDown).Maximum, CDec(IndataConfig(31)))
+    End Sub
+
+    <Fact>
     Public Sub DcModelLeavesOutTheRowsPrintExcelDrops()
         Dim page = Open(C_Type.HGM7110DC, "定时器设置")
         Assert.Null(page.FindItem(32))

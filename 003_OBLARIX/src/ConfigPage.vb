@@ -124,6 +124,7 @@ Public Class ConfigPage
     Private ReadOnly _items As New List(Of ConfigItem)
     Private _built As Boolean
     Private _loaded As Boolean
+    Private _ownToggle As Boolean
 
     ''' <summary>Every item registered by AddGroup / AddItem, in order.</summary>
     Public ReadOnly Property Items As List(Of ConfigItem)
@@ -259,6 +260,12 @@ Public Class ConfigPage
             End If
             row += 1
         Next
+        ' Mono gives every column zero width when all of a table's controls span columns.
+        If Not table.Controls.OfType(Of Label)().Any() Then
+            For Each c As Control In table.Controls
+                table.SetColumnSpan(c, 1)
+            Next
+        End If
         box.Controls.Add(table)
         flow.Controls.Add(box)
         Return box
@@ -311,7 +318,11 @@ Public Class ConfigPage
         For Each it In _items
             Select Case it.Kind
                 Case ItemKind.Number
-                    Dim v = CInt(Math.Round(DirectCast(it.Control, NumericUpDown).Value * Pow10(it.Scale)))
+                    Dim n = DirectCast(it.Control, NumericUpDown)
+                    Dim typed As Decimal
+                    ' Mono's box may not yet have taken typed text into Value: take it, clamped as the box clamps.
+                    If Decimal.TryParse(n.Text, typed) Then n.Value = Math.Min(n.Maximum, Math.Max(n.Minimum, typed))
+                    Dim v = CInt(Math.Round(n.Value * Pow10(it.Scale)))
                     SetRaw(it, If(it.Signed, Cuint16(CShort(v)), CUShort(v)))
                 Case ItemKind.Choice
                     Dim i = DirectCast(it.Control, ComboBox).SelectedIndex
@@ -347,10 +358,19 @@ Public Class ConfigPage
         LoadItems()
     End Sub
 
-    ''' <summary>The program toggles fr.Enabled False -> True to ask the open page to reload (ReadWriteFlag True) or store (False).</summary>
+    ''' <summary>
+    ''' The program toggles fr.Enabled False -> True to ask the open page to reload (ReadWriteFlag
+    ''' True) or store (False). Mono also disables every form, the main one first, while a dialog
+    ''' is up and enables them after it: that toggle is not the program's, and is ignored.
+    ''' </summary>
     Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
         MyBase.OnEnabledChanged(e)
-        If Not Enabled OrElse Not _built Then Exit Sub
+        If Not Enabled Then
+            _ownToggle = MdiParent Is Nothing OrElse MdiParent.Enabled
+            Exit Sub
+        End If
+        If Not _built OrElse Not _ownToggle Then Exit Sub
+        _ownToggle = False
         If ReadWriteFlag Then LoadItems() Else StoreItems()
     End Sub
 
