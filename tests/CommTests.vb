@@ -187,14 +187,7 @@ Public Class CommTests
 
     <Fact>
     Public Sub WriteAfterConfirmSendsExactlyTheChangedWordsAndTheModuleHoldsThem()
-        Prepare()
-        _sim = New GensetController("HGM7220")
-        _sim.StartTcp(502)
-        _main.IpAddr1.IpAddress = "127.0.0.1"
-        ChooseLink("TCP/IP")
-        WaitConnected("HGM7220")
-        _main.ToolStripButton9.PerformClick()
-        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.读取配置完成)), 8), String.Join(" | ", _messages))
+        ConnectHgm7220AndRead()
         IndataConfig(27) = 9                  ' 1101 stop delay
         IndataConfig(476) = 1234              ' 2120, the second chunk of the 2000 block
         IndataConfig(800) = 7                 ' 3035
@@ -228,14 +221,7 @@ Public Class CommTests
     ''' <summary>An edit on the open page reaches the write although the confirmation box comes between.</summary>
     <Fact>
     Public Sub WriteRightAfterAnEditOnTheOpenPageSendsTheEdit()
-        Prepare()
-        _sim = New GensetController("HGM7220")
-        _sim.StartTcp(502)
-        _main.IpAddr1.IpAddress = "127.0.0.1"
-        ChooseLink("TCP/IP")
-        WaitConnected("HGM7220")
-        _main.ToolStripButton9.PerformClick()
-        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.读取配置完成)), 8), String.Join(" | ", _messages))
+        ConnectHgm7220AndRead()
         _main.TreeViewEvents("定时器设置")
         DirectCast(fr, ConfigPage).FindItem(26).Control.Text = "21"    ' 1100 start delay, typed and taken by the box
         _main.ToolStripButton8.PerformClick()
@@ -459,6 +445,18 @@ Public Class CommTests
         _closer.Start()
         _main.TmrMain.Interval = 5
         _main.TmrMain.Start()
+    End Sub
+
+    ''' <summary>Connects to an HGM7220 stand-in over TCP/IP and reads its configuration from the tool bar.</summary>
+    Private Sub ConnectHgm7220AndRead()
+        Prepare()
+        _sim = New GensetController("HGM7220")
+        _sim.StartTcp(502)
+        _main.IpAddr1.IpAddress = "127.0.0.1"
+        ChooseLink("TCP/IP")
+        WaitConnected("HGM7220")
+        _main.ToolStripButton9.PerformClick()
+        Assert.True(WaitFor(Function() _messages.Contains(Info(ParaSet.info_Text.读取配置完成)), 8), String.Join(" | ", _messages))
     End Sub
 
     ''' <summary>Picks the link in the tool bar's port list as the user does (another one first, so the choice is a change).</summary>
