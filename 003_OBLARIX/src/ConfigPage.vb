@@ -231,7 +231,7 @@ Public Class ConfigPage
         End Select
     End Function
 
-    ''' <summary>Adds a group of items (one row each: name, control, unit) to parent, below the earlier groups.</summary>
+    ''' <summary>Adds a group of items (one row each: name, control, unit) to parent, below the earlier groups (not shown when none of its items is).</summary>
     Protected Function AddGroup(ByVal parent As Control, ByVal title As String, ByVal ParamArray items As ConfigItem()) As GroupBox
         Dim flow = TryCast(parent.Controls("ConfigFlow"), FlowLayoutPanel)
         If flow Is Nothing Then
@@ -267,6 +267,7 @@ Public Class ConfigPage
             Next
         End If
         box.Controls.Add(table)
+        If row = 0 AndAlso items.Length > 0 Then Return box
         flow.Controls.Add(box)
         Return box
     End Function

@@ -457,7 +457,7 @@ Public Class GensetController
             Dim register As Integer = CodeTableRegister + offset \ 2
             If register > &HFFFF Then Return
             Dim old As Integer = Registers(register)
-            Dim word As Integer = If(offset Mod 2 = 0, (value << 8) Or (old And &HFF), (old And &HFF00) Or value)
+            Dim word As Integer = If(offset Mod 2 = 0, (CInt(value) << 8) Or (old And &HFF), (old And &HFF00) Or value)
             Registers(register) = CUShort(word)
             If offset Mod 2 = 1 Then Writes.Add(New RegisterWrite(register, word))
         Else
