@@ -503,7 +503,7 @@ LoopRead:
             Num1 -= 1
             ' A bad reply resends the same chunk from LoopRead, so over USB the same tag byte is
             ' reused.
-            If Num1 > 0 Then GoTo LoopRead
+            If Num1 > 0 Then GoTo LoopRead Else GoTo ErrorHandler1
         End If
         ' Further chunks follow for every function except 1, 5 and 6. ByteNum is cleared so the
         ' next reply length is worked out from that chunk's own count.
@@ -606,7 +606,7 @@ LoopRead:
         Tmr_Rxd.Enabled = False
         ' Progress runs from 30 upward by chunks done. DataLeng is not yet reduced here, so 1040
         ' characters (10 chunks) show 30 after the first chunk and 93 after the last.
-        If NowWriteZK Then FrmMain.ToolStripProgressBar1.Value = 30 + ((CountLeng \ RLeng - DataLeng \ RLeng) * 70) / (CountLeng \ RLeng)
+        If NowWriteZK AndAlso CountLeng >= RLeng Then FrmMain.ToolStripProgressBar1.Value = 30 + ((CountLeng \ RLeng - DataLeng \ RLeng) * 70) / (CountLeng \ RLeng)
         If DataLeng > RLeng Then
             SendLeng += RLeng : DataLeng -= RLeng
             GoTo MultiCom
@@ -700,7 +700,7 @@ ErrorHandler1:
     Public Function ValueSet(ByVal a As UInt16, ByVal b As UInt16, ByVal c As UInt16) As UInt16
         Dim d As UInt16
         d = &HF : d = Not (d)
-        ValueSet = ((a >> (c And &HF)) And d) + b << (c And &HF) + a Mod (2 ^ c)
+        ValueSet = ((((a >> (c And &HF)) And d) + b) << (c And &HF)) + a Mod (2 ^ c)
     End Function
 
     ''' <summary>
