@@ -28,27 +28,30 @@ Partial Public Class FrmMain
             Dim FileHandle1 As Integer = FreeFile()
             FileOpen(FileHandle1, StrCurrentFile, OpenMode.Input)
             Version = New Version("0.0")
-            ' Stops at the first value that does not start with "Ver". That value is taken as the
-            ' model name.
-            While (Not EOF(FileHandle1))
-                Input(FileHandle1, m_buf)
-                ' With no "=" in the field, IndexOf gives -1, so the whole field is kept.
-                m_buf = m_buf.Substring(m_buf.IndexOf("=") + 1)
-                If Mid(m_buf, 1, 3) = "Ver" Then
-                    ' The New Version call throws if the text left after removing "Ver" is not a
-                    ' valid version.
-                    Version = New Version(m_buf.Replace("Ver", ""))
-                Else
-                    buf = m_buf
-                    Exit While
+            Try
+                ' Stops at the first value that does not start with "Ver". That value is taken as the
+                ' model name.
+                While (Not EOF(FileHandle1))
+                    Input(FileHandle1, m_buf)
+                    ' With no "=" in the field, IndexOf gives -1, so the whole field is kept.
+                    m_buf = m_buf.Substring(m_buf.IndexOf("=") + 1)
+                    If Mid(m_buf, 1, 3) = "Ver" Then
+                        ' The New Version call throws if the text left after removing "Ver" is not a
+                        ' valid version.
+                        Version = New Version(m_buf.Replace("Ver", ""))
+                    Else
+                        buf = m_buf
+                        Exit While
+                    End If
+                End While
+                ' G is 1 when a version entry was found, so the second pass skips the version and
+                ' model entries (two). Without one it skips only the model entry.
+                If Version.CompareTo(New Version("0.0")) > 0 Then
+                    G += 1
                 End If
-            End While
-            ' G is 1 when a version entry was found, so the second pass skips the version and
-            ' model entries (two). Without one it skips only the model entry.
-            If Version.CompareTo(New Version("0.0")) > 0 Then
-                G += 1
-            End If
-            FileClose(FileHandle1)
+            Finally
+                FileClose(FileHandle1)
+            End Try
             If buf = "HGM7110" Or buf = "HGM7120" Or buf = "HGM7210" Or buf = "HGM7220" Or buf = "HGM7110-DC" Or buf = "HGM7110A" Or buf = "HGM7120A" Or buf = "HGM7211" Or buf = "HGM7221" Then
                 InitValue(0) = buf
                 FreshMenuSelect(InitValue(0), True)
@@ -56,111 +59,114 @@ Partial Public Class FrmMain
                 Dim bufStr As String
                 FileHandle1 = FreeFile()
                 FileOpen(FileHandle1, StrCurrentFile, OpenMode.Input)
-                While (Not EOF(FileHandle1))
-                    Input(FileHandle1, m_buf)
-                    bufStr = m_buf
-                    m_buf = m_buf.Substring(m_buf.IndexOf("=") + 1)
-                    If SkipCount > G Then
-                        ' Before 2.0, text entries load as empty strings.
-                        If Version.CompareTo(New Version("2.0")) >= 0 Then
-                            buf = m_buf
-                        Else
-                            buf = ""
-                        End If
-                        RecordTemp = 0
-                        If Version.CompareTo(New Version("3.0")) = 0 AndAlso m_Addr = 583 AndAlso bufStr.IndexOf("=") >= 2 Then
-                            m_Addr += 2
-                        End If
-                        If (Version.CompareTo(New Version("2.0.1.6")) <= 0 Or Version.CompareTo(New Version("3.0")) = 0) AndAlso m_Addr = 77 Then
-                            m_Addr += 2
-                        End If
-                        If (Version.CompareTo(New Version("2.0.2.3")) <= 0 Or Version.CompareTo(New Version("3.0")) = 0) AndAlso m_Addr = 79 Then
-                            m_Addr += 1
-                        End If
-                        ' Version 2.0 files jump from 280 to 356, so addresses 280 to 355 keep
-                        ' their previous values.
-                        If Version.CompareTo(New Version("2.0")) = 0 And m_Addr = 280 Then
-                            m_Addr = 356
-                        End If
-
-
-                        ' Text entries are kept in Config_string, not in IndataConfig. From 2.0
-                        ' on, each one takes ten address slots: nine from RecordTemp plus the step
-                        ' at the end. Example: text at 389 makes the next entry 399.
-                        Select Case m_Addr
-                            Case 389 '传感器1
-                                Config_string.传感器1字符串 = buf
-                                RecordTemp = 9
-                            Case 440 '传感器2
-                                Config_string.传感器2字符串 = buf
-                                RecordTemp = 9
-                            Case 483 '传感器3
-                                Config_string.传感器3字符串 = buf
-                                RecordTemp = 9
-                            Case 530 '传感器4
-                                Config_string.传感器4字符串 = buf
-                                RecordTemp = 9
-                            Case 573 '传感器5
-                                Config_string.传感器5字符串 = buf
-                                RecordTemp = 9
-                            Case 590 '输入口1显示低
-                                Config_string.开关量输入口1显示字符串 = buf
-                                RecordTemp = 9
-                            Case 605 '输入口2显示低
-                                Config_string.开关量输入口2显示字符串 = buf
-                                RecordTemp = 9
-                            Case 620 '输入口3显示低
-                                Config_string.开关量输入口3显示字符串 = buf
-                                RecordTemp = 9
-                            Case 635 '输入口4显示低
-                                Config_string.开关量输入口4显示字符串 = buf
-                                RecordTemp = 9
-                            Case 650 '输入口5显示低    
-                                Config_string.开关量输入口5显示字符串 = buf
-                                RecordTemp = 9
-                            Case 665 '输入口6显示低
-                                Config_string.开关量输入口6显示字符串 = buf
-                                RecordTemp = 9
-                            Case 680 '输入口7显示低
-                                Config_string.开关量输入口7显示字符串 = buf
-                                RecordTemp = 9
-                            Case 695 '输入口8显示低
-                                Config_string.开关量输入口8显示字符串 = buf
-                                RecordTemp = 9
-                            Case 710 '输入口9显示低
-                                Config_string.开关量输入口9显示字符串 = buf
-                                RecordTemp = 9
-                            Case 725 '输入口10显示低
-                                Config_string.开关量输入口10显示字符串 = buf
-                                RecordTemp = 9
-                            Case 740 '输入口11显示低
-                                Config_string.开关量输入口11显示字符串 = buf
-                                RecordTemp = 9
-                            Case 755 '输入口12显示低
-                                Config_string.开关量输入口12显示字符串 = buf
-                                RecordTemp = 9
-                            Case 346 '维护报警
-                                Config_string.维护报警显示字符串 = buf
-                                RecordTemp = 9
-                        End Select
-                        ' Addresses past the end of IndataConfig go into IndataConfig_V86,
-                        ' starting at index 0. Val turns a non-numeric value into 0.
-                        If m_Addr < IndataConfig.Length Then
-                            If Version.CompareTo(New Version("2.0")) >= 0 Then                        '2.0以前的版本字符串只有1个字符不需要跳
-                                m_Addr = m_Addr + RecordTemp
-                                If RecordTemp = 0 Then IndataConfig((m_Addr)) = m_buf
+                Try
+                    While (Not EOF(FileHandle1))
+                        Input(FileHandle1, m_buf)
+                        bufStr = m_buf
+                        m_buf = m_buf.Substring(m_buf.IndexOf("=") + 1)
+                        If SkipCount > G Then
+                            ' Before 2.0, text entries load as empty strings.
+                            If Version.CompareTo(New Version("2.0")) >= 0 Then
+                                buf = m_buf
                             Else
-                                IndataConfig((m_Addr)) = m_buf
+                                buf = ""
                             End If
+                            RecordTemp = 0
+                            If Version.CompareTo(New Version("3.0")) = 0 AndAlso m_Addr = 583 AndAlso bufStr.IndexOf("=") >= 2 Then
+                                m_Addr += 2
+                            End If
+                            If (Version.CompareTo(New Version("2.0.1.6")) <= 0 Or Version.CompareTo(New Version("3.0")) = 0) AndAlso m_Addr = 77 Then
+                                m_Addr += 2
+                            End If
+                            If (Version.CompareTo(New Version("2.0.2.3")) <= 0 Or Version.CompareTo(New Version("3.0")) = 0) AndAlso m_Addr = 79 Then
+                                m_Addr += 1
+                            End If
+                            ' Version 2.0 files jump from 280 to 356, so addresses 280 to 355 keep
+                            ' their previous values.
+                            If Version.CompareTo(New Version("2.0")) = 0 And m_Addr = 280 Then
+                                m_Addr = 356
+                            End If
+
+
+                            ' Text entries are kept in Config_string, not in IndataConfig. From 2.0
+                            ' on, each one takes ten address slots: nine from RecordTemp plus the step
+                            ' at the end. Example: text at 389 makes the next entry 399.
+                            Select Case m_Addr
+                                Case 389 '传感器1
+                                    Config_string.传感器1字符串 = buf
+                                    RecordTemp = 9
+                                Case 440 '传感器2
+                                    Config_string.传感器2字符串 = buf
+                                    RecordTemp = 9
+                                Case 483 '传感器3
+                                    Config_string.传感器3字符串 = buf
+                                    RecordTemp = 9
+                                Case 530 '传感器4
+                                    Config_string.传感器4字符串 = buf
+                                    RecordTemp = 9
+                                Case 573 '传感器5
+                                    Config_string.传感器5字符串 = buf
+                                    RecordTemp = 9
+                                Case 590 '输入口1显示低
+                                    Config_string.开关量输入口1显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 605 '输入口2显示低
+                                    Config_string.开关量输入口2显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 620 '输入口3显示低
+                                    Config_string.开关量输入口3显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 635 '输入口4显示低
+                                    Config_string.开关量输入口4显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 650 '输入口5显示低    
+                                    Config_string.开关量输入口5显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 665 '输入口6显示低
+                                    Config_string.开关量输入口6显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 680 '输入口7显示低
+                                    Config_string.开关量输入口7显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 695 '输入口8显示低
+                                    Config_string.开关量输入口8显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 710 '输入口9显示低
+                                    Config_string.开关量输入口9显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 725 '输入口10显示低
+                                    Config_string.开关量输入口10显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 740 '输入口11显示低
+                                    Config_string.开关量输入口11显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 755 '输入口12显示低
+                                    Config_string.开关量输入口12显示字符串 = buf
+                                    RecordTemp = 9
+                                Case 346 '维护报警
+                                    Config_string.维护报警显示字符串 = buf
+                                    RecordTemp = 9
+                            End Select
+                            ' Addresses past the end of IndataConfig go into IndataConfig_V86,
+                            ' starting at index 0. Val turns a non-numeric value into 0.
+                            If m_Addr < IndataConfig.Length Then
+                                If Version.CompareTo(New Version("2.0")) >= 0 Then                        '2.0以前的版本字符串只有1个字符不需要跳
+                                    m_Addr = m_Addr + RecordTemp
+                                    If RecordTemp = 0 Then IndataConfig((m_Addr)) = m_buf
+                                Else
+                                    IndataConfig((m_Addr)) = m_buf
+                                End If
+                            Else
+                                IndataConfig_V86(m_Addr - IndataConfig.Length) = Val(m_buf)
+                            End If
+                            m_Addr = m_Addr + 1
                         Else
-                            IndataConfig_V86(m_Addr - IndataConfig.Length) = Val(m_buf)
+                            SkipCount = SkipCount + 1
                         End If
-                        m_Addr = m_Addr + 1
-                    Else
-                        SkipCount = SkipCount + 1
-                    End If
-                End While
-                FileClose(FileHandle1)
+                    End While
+                Finally
+                    FileClose(FileHandle1)
+                End Try
                 ReadWriteFlag = True
                 fr.Enabled = False
                 fr.Enabled = True
