@@ -42,7 +42,7 @@ Partial Public Class FrmMain
                     Output_C(64) = "064 保留"
                 End If
 
-            ElseIf (InitValue(0).EndsWith("10")) Or (InitValue(0) = "HGM7110A") Or (InitValue(0) = "HGM7211") Then
+            ElseIf (InitValue(0).EndsWith("10")) Or (InitValue(0) = "HGM7110-DC") Or (InitValue(0) = "HGM7110A") Or (InitValue(0) = "HGM7211") Then
                 ' Models without mains get these output slots labelled as reserved, so the
                 ' numbering of the list stays intact.
                 Output_C(31) = "031 保留"
@@ -91,7 +91,7 @@ Partial Public Class FrmMain
                     Output_E(64) = "064 Reserved"
                 End If
 
-            ElseIf (InitValue(0).EndsWith("10")) Or (InitValue(0) = "HGM7110A") Or (InitValue(0) = "HGM7211") Then
+            ElseIf (InitValue(0).EndsWith("10")) Or (InitValue(0) = "HGM7110-DC") Or (InitValue(0) = "HGM7110A") Or (InitValue(0) = "HGM7211") Then
                 Output_E(31) = "031 Reserved"
                 Output_E(46) = "046 Reserved"
                 Output_E(125) = "125 Reserved"
