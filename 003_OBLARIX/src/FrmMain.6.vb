@@ -16,11 +16,12 @@ Partial Public Class FrmMain
         ' 'soft/shuomingshu/OBLARIX
         Dim myRex As New System.Text.RegularExpressions.Regex(targetUrl, System.Text.RegularExpressions.RegexOptions.Multiline)
         Dim line As String = ""
+        Dim myHttpWebResponse As System.Net.HttpWebResponse = Nothing
         Try
             Dim myHttpWebRequest As System.Net.HttpWebRequest = CType(System.Net.WebRequest.Create(myUri), System.Net.HttpWebRequest)
             myHttpWebRequest.Method = "GET"
-            Dim myHttpWebResponse As System.Net.HttpWebResponse = CType(myHttpWebRequest.GetResponse(), System.Net.HttpWebResponse)
             myHttpWebRequest.KeepAlive = False
+            myHttpWebResponse = CType(myHttpWebRequest.GetResponse(), System.Net.HttpWebResponse)
             ' The page is decoded as GB2312 before matching.
             Dim myStreamReader As New System.IO.StreamReader(myHttpWebResponse.GetResponseStream(), System.Text.Encoding.GetEncoding("GB2312"))
             Do While Not myStreamReader.EndOfStream
@@ -44,6 +45,7 @@ Partial Public Class FrmMain
             NetErr = False
             Return line
         Catch ex As Exception
+            If myHttpWebResponse IsNot Nothing Then myHttpWebResponse.Close()
             NetErr = True
             Return line
         End Try
