@@ -41,9 +41,9 @@ Partial Public Class FrmMain
                 '逐个赋值
                 For ii = 0 To 757
                     '地址356-764存放的是变量 配置量
-                    If ((ii >= 356 And ii < 765)) Then '地址356-764存放的是变量//
+                    If ((ii >= 356 And ii < 683)) Then '地址356-764存放的是变量//
                         '考虑是否是负数
-                        If IndataConfig(ii) > 32768 Then
+                        If IndataConfig(ii) >= 32768 Then
                             RegConfigStr = GetName(ii) & "=" & Cint16(IndataConfig(ii))
                         Else
                             RegConfigStr = GetName(ii) & "=" & CStr(IndataConfig(ii))
@@ -69,8 +69,10 @@ Partial Public Class FrmMain
                             RegConfig = ii - 10 - 125
                         ElseIf ((ii >= 493 And ii <= 513)) Then
                             RegConfig = ii - 161
-                        ElseIf ((540 And ii <= 556)) Then
+                        ElseIf ((ii >= 540 And ii <= 556)) Then
                             RegConfig = ii - 189
+                        Else
+                            Continue For
                         End If
 
                         ' Runs after the slot is chosen and only replaces the text. Any address
@@ -176,7 +178,7 @@ Partial Public Class FrmMain
                             ElseIf IndataConfig(ii) = 1 Then
                                 RegConfigStr = GetName(ii) & "=使能"
                             End If
-                        ElseIf ((ii >= 765 And ii <= 694)) Then
+                        ElseIf ((ii >= 683 And ii <= 694)) Then
                             RegConfig = ii - 84 - 60 - 26 - 253
                             Select Case ii
                                 Case 683, 685, 687, 689, 691, 693
@@ -201,9 +203,9 @@ Partial Public Class FrmMain
                 '逐个赋值
                 For ii = 0 To 694
                     '地址356-764存放的是变量 配置量
-                    If ((ii >= 356 And ii < 765)) Then '地址356-764存放的是变量//
+                    If ((ii >= 356 And ii < 683)) Then '地址356-764存放的是变量//
                         '考虑是否是负数
-                        If IndataConfig(ii) > 32768 Then
+                        If IndataConfig(ii) >= 32768 Then
                             RegConfigStr = GetName(ii) & "=" & Cint16(IndataConfig(ii))
                         Else
                             RegConfigStr = GetName(ii) & "=" & CStr(IndataConfig(ii))
@@ -353,7 +355,7 @@ Partial Public Class FrmMain
                             ElseIf IndataConfig(ii) = 1 Then
                                 RegConfigStr = GetName(ii) & "=Enable"
                             End If
-                        ElseIf ((ii >= 765 And ii <= 694)) Then
+                        ElseIf ((ii >= 683 And ii <= 694)) Then
                             RegConfig = ii - 84 - 60 - 26 - 253
                             Select Case ii
                                 Case 683, 685, 687, 689, 691, 693
