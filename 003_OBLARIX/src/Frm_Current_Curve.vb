@@ -114,7 +114,7 @@ Public Class Frm_Current_Curve
             End If
             ' X snaps to whole mA, or to 0.1 V for voltage, which matches the tenths kept in the
             ' table.
-            If Format(Series1.Xscreentovalue(e.x), "0") < 0 Then
+            If Series1.Xscreentovalue(e.x) < 0 Then
                 Series1.ValueLists(0).Value(CurrentPoint) = 0
             ElseIf (Format(Series1.Xscreentovalue(e.x), "0") > AxTChart1.Axis.Bottom.Maximum And Format(Series1.Xscreentovalue(e.x), "0") <= Xmax) Then
                 Series1.ValueLists(0).Value(CurrentPoint) = AxTChart1.Axis.Bottom.Maximum
@@ -130,9 +130,9 @@ Public Class Frm_Current_Curve
             End If
             ' Keeps the two points in X order. Point 1 cannot go left of point 0, and point 0
             ' cannot go right of point 1; with only two points, CurrentPoint < 1 means point 0.
-            If CurrentPoint > 0 And Series1.ValueLists(0).Value(CurrentPoint - 1) > Format(Series1.Xscreentovalue(e.x), "0") Then
+            If CurrentPoint > 0 AndAlso Series1.ValueLists(0).Value(CurrentPoint - 1) > Format(Series1.Xscreentovalue(e.x), "0") Then
                 Series1.ValueLists(0).Value(CurrentPoint) = Series1.ValueLists(0).Value(CurrentPoint - 1)
-            ElseIf CurrentPoint < 1 And Series1.ValueLists(0).Value(CurrentPoint + 1) < Format(Series1.Xscreentovalue(e.x), "0") Then
+            ElseIf CurrentPoint < 1 AndAlso Series1.ValueLists(0).Value(CurrentPoint + 1) < Format(Series1.Xscreentovalue(e.x), "0") Then
                 Series1.ValueLists(0).Value(CurrentPoint) = Series1.ValueLists(0).Value(CurrentPoint + 1)
             End If
             AxTChart1.Repaint()
