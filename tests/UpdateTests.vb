@@ -13,6 +13,8 @@ Public Class UpdateTests
         Assert.Equal(1, CInt(f.ChkVersionType("2.0.3.0", "2.0.2.9")))    ' older on the server
         Assert.Equal(2, CInt(f.ChkVersionType("2.0.3.0+9cee276", "2.0.4.0")))   ' bad client version
         Assert.Equal(3, CInt(f.ChkVersionType("2.0.3.0", "2.0.4")))      ' bad server version
+        Assert.Equal(0, CInt(f.ChkVersionType("2.0.9.0", "V2.0.10.0")))  ' a part of two digits
+        Assert.Equal(0, CInt(ChkVersionType("2.0.9.0", "V2.0.10.0")))
         Assert.Equal(0, CInt(ChkVersionType("2.0.3.0", "V2.0.4.0")))     ' Common's copy agrees
         Assert.Equal(2, CInt(ChkVersionType("2.0", "2.0.4.0")))
         Assert.Equal(3, CInt(ChkVersionType("2.0.3.0", "x")))

@@ -1271,7 +1271,7 @@ ErrorHandler1:
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function ChkVersionType(ByVal Ver1 As String, ByVal Ver2 As String) As Byte
-        Dim strReg As String = "^(\d\.){3}\d$" '版本规则
+        Dim strReg As String = "^(\d+\.){3}\d+$" '版本规则
         Dim arrey1(), arrey2() As String, k As Byte
         Dim isMatching As New Regex(strReg)
         Ver1 = Trim(Ver1.Replace("V", "")) : Ver1 = Trim(Ver1.Replace("v", ""))

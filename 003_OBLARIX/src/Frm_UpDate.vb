@@ -264,7 +264,7 @@ Public Class Frm_UpDate
                 End If
             Next
         End If
-        TreeView1.Nodes(0).ExpandAll() 'Expand the treeview's root
+        If TreeView1.Nodes.Count > 0 Then TreeView1.Nodes(0).ExpandAll() 'Expand the treeview's root
     End Sub
 
     ''' <summary>  
@@ -292,7 +292,7 @@ Public Class Frm_UpDate
         Dim VerString1() As String
         Dim VerString2() As String
         Dim i As Byte
-        Dim ChkFormatString As String = "^(\d\.){3}\d$"
+        Dim ChkFormatString As String = "^(\d+\.){3}\d+$"
         Dim Chker As New Regex(ChkFormatString)
         Ver1 = Trim(Ver1.Replace("V", ""))
         Ver1 = Trim(Ver1.Replace("v", ""))
