@@ -61,10 +61,10 @@ Partial Public Class Frm_实时1
                 End If
             End If
         Next j
-        ' The list is cleared and refilled only when one of its first 20 names differs from the
+        ' The list is cleared and refilled only when one of its names differs from the
         ' previous call. An unchanged list is not touched, so its selection and scroll position
         ' stay.
-        For j = 0 To 19
+        For j = 0 To 50
             If ActionStr(0, j) <> Actionstr1(0, j) Then
                 ListBox1.Items.Clear()
                 ' When the count is 0 this loop does not run, so the list stays empty.
@@ -75,7 +75,7 @@ Partial Public Class Frm_实时1
             End If
         Next
 
-        For j = 0 To 19
+        For j = 0 To 50
             If ActionStr(1, j) <> Actionstr1(1, j) Then
                 ListBox2.Items.Clear()
                 For i As UInt16 = 1 To ActionNum(1)
@@ -85,7 +85,7 @@ Partial Public Class Frm_实时1
             End If
         Next
 
-        For j = 0 To 19
+        For j = 0 To 50
             If ActionStr(2, j) <> Actionstr1(2, j) Then
                 ListBox3.Items.Clear()
                 For i As UInt16 = 1 To ActionNum(2)
@@ -95,7 +95,7 @@ Partial Public Class Frm_实时1
             End If
         Next
 
-        For j = 0 To 19
+        For j = 0 To 50
             If ActionStr(3, j) <> Actionstr1(3, j) Then
                 ListBox4.Items.Clear()
                 For i As UInt16 = 1 To ActionNum(3)
@@ -105,7 +105,7 @@ Partial Public Class Frm_实时1
             End If
         Next
 
-        For j = 0 To 19
+        For j = 0 To 50
             If ActionStr(4, j) <> Actionstr1(4, j) Then
                 ListBox5.Items.Clear()
                 For i As UInt16 = 1 To ActionNum(4)
