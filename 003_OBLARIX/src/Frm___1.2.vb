@@ -576,7 +576,7 @@ Partial Public Class Frm_实时1
                             Label142.Visible = False
                             Label135.Visible = False
                         Else
-                            Label135.Text = RealTimeData(145) & "s"
+                            Label135.Text = CLng(RealTimeData(145) / 10) & "s"
                             Label142.Visible = True
                             Label135.Visible = True
                         End If
