@@ -62,7 +62,9 @@ Partial Public Class Frm_实时1
                 ' Finishes the index begun in the previous register. Its trailing byte is then
                 ' read the same way as a fresh low byte.
                 d_Configuration_Parameter_ = ((d_high - 250) * 256) + (val2 >> 8)
-                If d_Configuration_Parameter_ >= Len(StrWord) + Len(OtherStrWord) Then
+                If d_Configuration_Parameter_ >= Len(StrWord) + Len(OtherStrWord) + Len(LabelStrWord) Then
+                    d1 = d1 & "  "
+                ElseIf d_Configuration_Parameter_ >= Len(StrWord) + Len(OtherStrWord) Then
                     d_Configuration_Parameter_ = d_Configuration_Parameter_ - Len(StrWord) - Len(OtherStrWord)
                     d1 = d1 & Mid(LabelStrWord, d_Configuration_Parameter_ + 1, 1)
                 ElseIf d_Configuration_Parameter_ >= Len(StrWord) Then
