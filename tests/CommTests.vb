@@ -190,6 +190,7 @@ Public Class CommTests
         ConnectHgm7220AndRead()
         IndataConfig(27) = 9                  ' 1101 stop delay
         IndataConfig(476) = 1234              ' 2120, the second chunk of the 2000 block
+        IndataConfig(690) = 5                 ' past the 2500 block that is read (585 to 689): not written
         IndataConfig(800) = 7                 ' 3035
         IndataConfig_V86(3) = 12              ' &H4D9 + 3
 

@@ -74,7 +74,8 @@ Module HGM7200MainF
                         ' InStr returns 0 when nothing is found, so U2 equal to Len(StrWord) means
                         ' the character is not in OtherStrWord either.
                         If U2 = Len(StrWord) Then
-                            U2 = InStr(LabelStrWord, K_string, CompareMethod.Text) + Len(StrWord) + Len(OtherStrWord)
+                            U2 = InStr(LabelStrWord, K_string, CompareMethod.Text)
+                            If U2 > 0 Then U2 = U2 + Len(StrWord) + Len(OtherStrWord)
                         End If
                     End If
 
@@ -330,7 +331,7 @@ Module HGM7200MainF
 
     Public Function WriteConfig() As Boolean
         Dim I_String As String
-        Dim i As UInt16 = 0
+        Dim i As Integer = 0
         Dim Order_i As UInt16 = 0   '第i个通信命令
         Dim NewDataErr As Boolean = False '限制数据
         Dim Success As Boolean = False
@@ -365,7 +366,7 @@ Module HGM7200MainF
                     ' written only for type &H1C21; otherwise the rest of the block is left out.
                     If RealTimeData(171) < &H18 And i >= &H118 Then
                         If RealTimeData(170) <> &H1C21 Then
-                            i = 356
+                            i = 355
                             Continue For
                         End If
                     End If
@@ -384,8 +385,8 @@ Module HGM7200MainF
                 End If    'i=356-584
 
                 If i >= 585 And i < 690 Then Order_i = &H9C4 + i - &H249 'i=585-689
-                ' Indices 691 to 764 are never written.
-                If i < 765 And i > 690 Then Continue For
+                ' Indices 690 to 764 are never written, as ReadModConfig reads 585 to 689 only.
+                If i < 765 And i > 689 Then Continue For
                 If i >= 765 And i < 851 Then Order_i = &HBB8 + i - 765  'i=765-850
 
                 If i >= 851 And i < 861 Then
@@ -687,7 +688,7 @@ Last:
                             Next
                         Else
                             MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-
+                            ComCmd.RConfig = False
                             Exit Select
                         End If
                     End If
@@ -884,6 +885,7 @@ Last:
                 ' Font data goes before the code tables. WriteUcode sets ReadUcode, so step 15
                 ' reloads the tables from the module.
                 WriteFlashZK()  '烧字库
+                If WorkNum = 0 Then Exit Select
                 WriteUcode()    '写入6段机器码
                 ComCmd.WriteChars = False   'False用于写入汉字和机器码，True：还未写入机器码
                 WriteZiKuFlag = False   '
