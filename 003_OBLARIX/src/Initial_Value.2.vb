@@ -1107,9 +1107,10 @@ Partial Module Initial_Value
             Define.GetName(j + 3) = "Transit Check Time(s)"
             Define.GetName(j + 4) = "Transit Check Fail"
             Define.GetName(j + 5) = "Close Check"
+            Define.GetName(j + 6) = "Mains Fail Immediate Trip"
 
-            ' Only offsets 0 to 5 of the transfer block are named in this branch, so index 144 has
-            ' no English name. The step stays 7 so that j = 145 and the later bases match the
+            ' Offsets 0 to 6 of the transfer block are named in this branch, as in the Chinese
+            ' branch. The step stays 7 so that j = 145 and the later bases match the
             ' Chinese layout.
             j += 7
             Define.GetName(j + 0) = "Power On Mode"
@@ -1395,14 +1396,14 @@ Partial Module Initial_Value
 
 
             Define.GetName(j + 59) = "Oil pressure sensor lower limit shutdown delay(s)"
-            Define.GetName(j + 60) = "Oil pressure sensor upper limit shutdown enable"
-            Define.GetName(j + 61) = "Oil pressure sensor upper limit shutdown setval(%)"
-            Define.GetName(j + 62) = "Oil pressure sensor upper limit shutdown reyurn(%)"
-            Define.GetName(j + 63) = "Oil pressure sensor upper limit shutdown delay(s)"
-            Define.GetName(j + 64) = "Oil pressure sensor lower limit shutdown enable"
-            Define.GetName(j + 65) = "Oil pressure sensor lower limit shutdown setval(%)"
-            Define.GetName(j + 66) = "Oil pressure sensor lower limit shutdown return(%)"
-            Define.GetName(j + 67) = "Oil pressure sensor lower limit shutdown delay(s)"
+            Define.GetName(j + 60) = "Oil pressure sensor upper limit warn enable"
+            Define.GetName(j + 61) = "Oil pressure sensor upper limit warn setval(%)"
+            Define.GetName(j + 62) = "Oil pressure sensor upper limit warn return(%)"
+            Define.GetName(j + 63) = "Oil pressure sensor upper limit warn delay(s)"
+            Define.GetName(j + 64) = "Oil pressure sensor lower limit warn enable"
+            Define.GetName(j + 65) = "Oil pressure sensor lower limit warn setval(%)"
+            Define.GetName(j + 66) = "Oil pressure sensor lower limit warn return(%)"
+            Define.GetName(j + 67) = "Oil pressure sensor lower limit warn delay(s)"
             Define.GetName(j + 68) = "Oil pressure sensor X1 resistance"
             Define.GetName(j + 69) = "Oil pressure sensor X2 resistance"
             Define.GetName(j + 70) = "Oil pressure sensor X3 resistance"
@@ -1717,7 +1718,7 @@ Partial Module Initial_Value
             Define.GetName(j + 25) = "2# Acc.UV ShutDown Delay(s)"
             Define.GetName(j + 26) = "1# Acc.OV ShutDown"
             Define.GetName(j + 27) = "1# Acc.OV ShutDown Setval(%)"
-            Define.GetName(j + 28) = "1# Acc.UV ShutDown Delay(s)"
+            Define.GetName(j + 28) = "1# Acc.OV ShutDown Delay(s)"
             Define.GetName(j + 29) = "2# Acc.OV ShutDown"
             Define.GetName(j + 30) = "2# Acc.OV ShutDown Setval(%)"
             Define.GetName(j + 31) = "2# Acc.OV ShutDown Delay(s)"
