@@ -1033,7 +1033,7 @@ Partial Module Initial_Value
         InitConfig(i + 59) = 0
         InitConfig(i + 60) = 20
         InitConfig(i + 61) = 20
-        InitConfig(i + 68) = 0
+        InitConfig(i + 62) = 0
         InitConfig(i + 63) = 0
         InitConfig(i + 64) = 0
         InitConfig(i + 65) = 0
