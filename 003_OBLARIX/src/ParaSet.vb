@@ -672,7 +672,7 @@ Module ParaSet
                                     "020 Fuel Pump Contorl", _
                                     "021 Heater Control", _
                                     "022 Cooler Control", _
-                                    "023 Reserved", _
+                                    "023 Fuel Pre-supply", _
                                     "024 Excite Generator", _
                                     "025 Pre-lubricate", _
                                     "026 RemotePCOutput", _
@@ -1475,7 +1475,7 @@ Module ParaSet
                                         "26 Aux High Temp",
                                         "27 Aux Low OP",
                                         "28 Remote Start On Load",
-                                        "29 Remote Start Off Load",
+                                        "29 Reserved",
                                         "30 Aux Manual Start",
                                         "31 1# Acc.Charge Close",
                                         "32 2# Acc.Charge Close",
@@ -1772,7 +1772,7 @@ Module ParaSet
                                     "020 Fuel Pump Contorl",
                                    "021 Heater Control",
                                     "022 Cooler Control",
-                                    "023 Reserved",
+                                    "023 Fuel Pre-supply",
                                     "024 Reserved",
                                     "025 Pre-lubricate",
                                     "026 RemotePCOutput",
