@@ -32,13 +32,18 @@ Public Class PrintConfig
 
     ''' <summary>
     ''' pNo and hi are shared by every instance and carry the page number and next row index from
-    ''' one PrintPage call to the next; they return to 1 and 0 only once every row is printed.
+    ''' one PrintPage call to the next; they return to 1 and 0 once every row is printed and when a job begins.
     ''' </summary>
     Private Shared pNo As Integer = 1
     Private Shared hi As Integer = 0
 
     Public Sub New()
         AddHandler PrintDocument1.PrintPage, AddressOf pd_PrintMain
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pNo = 1
+        hi = 0
     End Sub
 
     Private Sub GetLargestWidthOfColumn(ByVal g As Graphics)
@@ -81,8 +86,6 @@ Public Class PrintConfig
             ' The row height comes from the last header measured.
             RowHeigth = cellSize.Height
 
-            col.Dispose()
-
             For r As Integer = 0 To DGV.Rows.Count - 1
 
                 Dim row As DataGridViewRow = DGV.Rows(r)
@@ -97,8 +100,6 @@ Public Class PrintConfig
 
                 End If
 
-                row.Dispose()
-
             Next
 
         Next
@@ -111,14 +112,16 @@ Public Class PrintConfig
         Dim i As Integer
 
         ' Tries scales 100 down to 1 and returns the first whose total fits, counting wInc per
-        ' column. For example, widths 300 and 200 with a 400 page fit at 78: 234 + 156 + 10 = 400.
+        ' visible column. For example, widths 300 and 200 with a 400 page fit at 78: 234 + 156 + 10 = 400.
         For Scale As Integer = 100 To 1 Step -1
 
             Dim sum As Single = 0
 
             For i = 0 To len - 1
                 ColumnsWidth(i) = orgColumnsWidth(i) * Scale / 100
-                sum = sum + orgColumnsWidth(i) * Scale / 100 + wInc
+                If DGV.Columns(i).Visible Then
+                    sum = sum + orgColumnsWidth(i) * Scale / 100 + wInc
+                End If
             Next
 
             If sum <= pWidth Then
@@ -148,7 +151,9 @@ Public Class PrintConfig
 
         Dim i As Integer
         Dim size As New SizeF
-        size = e.Graphics.MeasureString(Title, New Font("宋体", 30, FontStyle.Bold))
+        Using titleFont As New Font("宋体", 30, FontStyle.Bold)
+            size = e.Graphics.MeasureString(Title, titleFont)
+        End Using
         ' Space for a 30-point title is kept above the table on every page, although the title is
         ' drawn only on page 1.
         MainStartHeigth = size.Height + e.MarginBounds.Top
@@ -180,7 +185,7 @@ Public Class PrintConfig
 
         ' Rows are taken from the shared index hi until the rows run out or the page height is
         ' reached, so a later page resumes where the previous one stopped.
-        Do While hi < DGV.Rows.Count And StartHeigth < e.MarginBounds.Height
+        Do While hi < DGV.Rows.Count And StartHeigth < e.MarginBounds.Bottom
 
             StartPos = e.MarginBounds.Left
 
@@ -225,16 +230,20 @@ Public Class PrintConfig
                 ' table, then it is centred over the table.
                 For i = 30 To 1 Step -1
 
-                    size = e.Graphics.MeasureString(Title, New Font("宋体", i, FontStyle.Bold))
-                    If size.Width < StartPos - e.MarginBounds.Left Then
-                        G.DrawString(Title, New Font("宋体", i, FontStyle.Bold), Brushes.Black, (StartPos - e.MarginBounds.Left - size.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - size.Height) / 2)
-                        Exit For
-                    End If
+                    Using titleFont As New Font("宋体", i, FontStyle.Bold)
+                        size = e.Graphics.MeasureString(Title, titleFont)
+                        If size.Width < StartPos - e.MarginBounds.Left Then
+                            G.DrawString(Title, titleFont, Brushes.Black, (StartPos - e.MarginBounds.Left - size.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - size.Height) / 2)
+                            Exit For
+                        End If
+                    End Using
 
                 Next
 
             Else
-                G.DrawString(Title, New Font("宋体", 30, FontStyle.Bold), Brushes.Black, (StartPos - e.MarginBounds.Left - size.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - size.Height) / 2)
+                Using titleFont As New Font("宋体", 30, FontStyle.Bold)
+                    G.DrawString(Title, titleFont, Brushes.Black, (StartPos - e.MarginBounds.Left - size.Width) / 2 + e.MarginBounds.Left, (MainStartHeigth - size.Height) / 2)
+                End Using
             End If
         End If
 
@@ -244,7 +253,7 @@ Public Class PrintConfig
         G.DrawLine(Pens.Black, StartPos, MainStartHeigth, StartPos, StartHeigth)
 
         ' Another page is requested only while rows remain and the next row would not fit.
-        If StartHeigth + RowHeigth > e.MarginBounds.Height And hi < DGV.Rows.Count Then
+        If StartHeigth + RowHeigth > e.MarginBounds.Bottom And hi < DGV.Rows.Count Then
 
             e.HasMorePages = True
 
@@ -302,8 +311,9 @@ Public Class PrintConfig
     End Sub
 
     Public Sub PrintPreviewFont()
-        FontDialog1.ShowDialog()
-        PrintFont = FontDialog1.Font
+        If FontDialog1.ShowDialog() = DialogResult.OK Then
+            PrintFont = FontDialog1.Font
+        End If
     End Sub
 
     Public Sub Print()
