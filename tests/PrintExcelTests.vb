@@ -32,6 +32,7 @@ Public Class PrintExcelTests
                                               IndataConfig(1) = 231        ' 市电额定电压
                                               IndataConfig(2) = 600        ' 市电额定频率, tenths
                                               IndataConfig(41) = 1800      ' 发动机额定转速
+                                              IndataConfig(75) = 40        ' 起动成功转速(%): 1800 × 40 passes 65535
                                               IndataConfig(155) = 1        ' GSM使能
                                               IndataConfig(851) = 1        ' 备用配置1 使能
                                               Config_string.维护报警显示字符串 = "换机油"
@@ -47,6 +48,8 @@ Public Class PrintExcelTests
         Assert.Equal("231", Value(rows, "市电配置", "市电额定电压(V)"))
         Assert.Equal("60.0", Value(rows, "市电配置", "市电额定频率(Hz)"))
         Assert.Equal("1800", Value(rows, "发动机配置", "发动机额定转速(r/min)"))
+        Assert.Equal("40%(720.0r/min)", Value(rows, "发动机配置", "起动成功转速(%)"))
+        Assert.Equal(ParaSet.Action_C(IndataConfig(132)), Value(rows, "负载配置", "逆功率动作"))
         Assert.Equal("使能", Value(rows, "GSM配置", "GSM使能"))
         Assert.Equal("换机油", Value(rows, "定时及维护配置", "维护报警显示字符串"))
         Assert.Equal("使能", Value(rows, "备用配置1", "配置1使能设置"))

@@ -101,7 +101,14 @@ Public Class PrintExcel
         If arrData IsNot Nothing Then
             _ArrData = arrData
         End If
-        If Me._ArrName Is Nothing Or Me._ArrData Is Nothing Then str = Me.Info(InfoNum.配置项目不能为空)
+        ' The names come from Getname1, so only a missing data array stops the print.
+        If Me._ArrData Is Nothing Then
+            str = Me.Info(InfoNum.配置项目不能为空)
+            excelapplication.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(excelapplication) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelapplication)
+            MsgBox(str, MsgBoxStyle.Exclamation, "警告")
+            Exit Sub
+        End If
         saveDialog = New SaveFileDialog()
         With saveDialog
             ' The default name and filter keep .xls, the format of the template that is copied
@@ -202,9 +209,9 @@ Public Class PrintExcel
             ' 132, raises an overflow instead of printing.
             excelsheet.Cells(PYExcel + 17, 5) = Define.IndataConfig(74) & "%(" & Format(CUShort(Define.IndataConfig(84) * Define.IndataConfig(74)) / 1000, "0.0") & "Hz)"
             ' Row 52 (34 + 18) shows index 75 as a percentage of the rated speed at index 41. For
-            ' example, 1500 × 30 / 100 gives "30%(450.0r/min)". A product above 65535 overflows
-            ' the same way.
-            excelsheet.Cells(PYExcel + 18, 2) = Define.IndataConfig(75) & "%(" & Format(CUShort(Define.IndataConfig(41) * Define.IndataConfig(75)) / 100, "0.0") & "r/min)"
+            ' example, 1500 × 30 / 100 gives "30%(450.0r/min)". The product is formed as an
+            ' Integer, so it does not overflow.
+            excelsheet.Cells(PYExcel + 18, 2) = Define.IndataConfig(75) & "%(" & Format(CInt(Define.IndataConfig(41)) * Define.IndataConfig(75) / 100, "0.0") & "r/min)"
             '---------发电机-------------------------------------------------------ok
             PYExcel = 58
             ' 39 generator items from index 80 fill rows 58 to 77.
@@ -220,7 +227,7 @@ Public Class PrintExcel
             SetValue(excelsheet, 19, PYExcel, 119)
             excelsheet.Cells(PYExcel + 2, 5) = Switch_EC(ParaSet.Action_C, ParaSet.Action_E, 124, -1)
             excelsheet.Cells(PYExcel + 3, 2) = Switch_EC(ParaSet.DelayType_C, ParaSet.DelayType_E, 125, -1)
-            excelsheet.Cells(PYExcel + 7, 5) = Switch_EC(ParaSet.Action_C, ParaSet.Action_E, 132, -1)
+            excelsheet.Cells(PYExcel + 6, 5) = Switch_EC(ParaSet.Action_C, ParaSet.Action_E, 132, -1)
             excelsheet.Cells(PYExcel + 9, 2) = Switch_EC(ParaSet.Action_C, ParaSet.Action_E, 137, -1)
             '----------ATS-------------------------------------------------------ok
             PYExcel = 97
@@ -734,27 +741,16 @@ Public Class PrintExcel
                 excelRow = CShort(excelRow + 3)
                 config = CShort(config + 15)
             Next
-            ' After seven passes config is 585 + 7 × 15 = 690, so this reads entry 690. That one
-            ' result decides all seven name cells below.
-            If Define.IndataConfig(config) = 0 Then
-                ' Each name goes in E of that input's third row: PYExcel + 2, +5, and so on up to
-                ' +20.
-                .Cells(PYExcel + 2, 5) = Define.Config_string.开关量输入口1显示字符串
-                .Cells(PYExcel + 5, 5) = Define.Config_string.开关量输入口2显示字符串
-                .Cells(PYExcel + 8, 5) = Define.Config_string.开关量输入口3显示字符串
-                .Cells(PYExcel + 11, 5) = Define.Config_string.开关量输入口4显示字符串
-                .Cells(PYExcel + 14, 5) = Define.Config_string.开关量输入口5显示字符串
-                .Cells(PYExcel + 17, 5) = Define.Config_string.开关量输入口6显示字符串
-                .Cells(PYExcel + 20, 5) = Define.Config_string.开关量输入口7显示字符串
-            Else
-                .Cells(PYExcel + 2, 5) = ""
-                .Cells(PYExcel + 5, 5) = ""
-                .Cells(PYExcel + 8, 5) = ""
-                .Cells(PYExcel + 11, 5) = ""
-                .Cells(PYExcel + 14, 5) = ""
-                .Cells(PYExcel + 17, 5) = ""
-                .Cells(PYExcel + 20, 5) = ""
-            End If
+            ' Each input's own setting code (585 + 15n) decides whether its name is shown.
+            ' Each name goes in E of that input's third row: PYExcel + 2, +5, and so on up to
+            ' +20.
+            .Cells(PYExcel + 2, 5) = IIf(Define.IndataConfig(585) = 0, Define.Config_string.开关量输入口1显示字符串, "")
+            .Cells(PYExcel + 5, 5) = IIf(Define.IndataConfig(600) = 0, Define.Config_string.开关量输入口2显示字符串, "")
+            .Cells(PYExcel + 8, 5) = IIf(Define.IndataConfig(615) = 0, Define.Config_string.开关量输入口3显示字符串, "")
+            .Cells(PYExcel + 11, 5) = IIf(Define.IndataConfig(630) = 0, Define.Config_string.开关量输入口4显示字符串, "")
+            .Cells(PYExcel + 14, 5) = IIf(Define.IndataConfig(645) = 0, Define.Config_string.开关量输入口5显示字符串, "")
+            .Cells(PYExcel + 17, 5) = IIf(Define.IndataConfig(660) = 0, Define.Config_string.开关量输入口6显示字符串, "")
+            .Cells(PYExcel + 20, 5) = IIf(Define.IndataConfig(675) = 0, Define.Config_string.开关量输入口7显示字符串, "")
         End With
     End Sub
     ''' <summary>
@@ -2174,14 +2170,14 @@ Public Class PrintExcel
             Me.Getname1(i + 57) = "lower limit shutdown enable*"
             Me.Getname1(i + 58) = "lower limit shutdown setval(%)"
             Me.Getname1(i + 59) = "lower limit shutdown delay(s)"
-            Me.Getname1(i + 60) = "upper limit shutdown enable*"
-            Me.Getname1(i + 61) = "upper limit shutdown setval(%)"
-            Me.Getname1(i + 62) = "upper limit shutdown reyurn(%)"
-            Me.Getname1(i + 63) = "upper limit shutdown delay(s)"
-            Me.Getname1(i + 64) = "lower limit shutdown enable*"
-            Me.Getname1(i + 65) = "lower limit shutdown setval(%)"
-            Me.Getname1(i + 66) = "lower limit shutdown return(%)"
-            Me.Getname1(i + 67) = "lower limit shutdown delay(s)"
+            Me.Getname1(i + 60) = "upper limit warn enable*"
+            Me.Getname1(i + 61) = "upper limit warn setval(%)"
+            Me.Getname1(i + 62) = "upper limit warn return(%)"
+            Me.Getname1(i + 63) = "upper limit warn delay(s)"
+            Me.Getname1(i + 64) = "lower limit warn enable*"
+            Me.Getname1(i + 65) = "lower limit warn setval(%)"
+            Me.Getname1(i + 66) = "lower limit warn return(%)"
+            Me.Getname1(i + 67) = "lower limit warn delay(s)"
             Me.Getname1(i + 68) = "X1 resistance"
             Me.Getname1(i + 69) = "X2 resistance"
             Me.Getname1(i + 70) = "X3 resistance"
@@ -2481,7 +2477,7 @@ Public Class PrintExcel
             Me.Getname1(i + 25) = "2# Acc.UV ShutDown Delay(s)"
             Me.Getname1(i + 26) = "1# Acc.OV ShutDown*"
             Me.Getname1(i + 27) = "1# Acc.OV ShutDown Setval(%)"
-            Me.Getname1(i + 28) = "1# Acc.UV ShutDown Delay(s)"
+            Me.Getname1(i + 28) = "1# Acc.OV ShutDown Delay(s)"
             Me.Getname1(i + 29) = "2# Acc.OV ShutDown*"
             Me.Getname1(i + 30) = "2# Acc.OV ShutDown Setval(%)"
             Me.Getname1(i + 31) = "2# Acc.OV ShutDown Delay(s)"
