@@ -117,6 +117,9 @@ Module WriteWordAndStr
             filename = Application.StartupPath & "\hzk32f.dat"
             Try
                 ' Each 32-dot glyph takes 128 bytes from &H3000; code &H3001 starts at byte 128.
+                If StrUcode < &H3000S Then
+                    Return New String("0"c, 256)
+                End If
                 tmpH = (StrUcode - &H3000S) * 128
 
                 ' Any failure here lands in the Catch, which warns and returns 256 zeros.
