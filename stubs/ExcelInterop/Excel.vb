@@ -1,6 +1,6 @@
 ' Stand-in for the Excel automation library (Microsoft.Office.Interop.Excel, Excel's COM
 ' interop assembly), which no package registry serves. Written from its callers in
-' 003_OBLARIX/src/PrintExcel.vb; it has only the members they use: New ApplicationClass,
+' OBLARIX/PrintExcel.vb; it has only the members they use: New ApplicationClass,
 ' Workbooks.Open, Workbook.Sheets(i), Workbook.Save, Application.Quit, Worksheet.Cells(r, c)
 ' (read, assigned, .Value), Worksheet.Range("B5:E5") with Merge, WrapText, Font.Bold and
 ' RowHeight, and Cells.Rows("a:b").Delete.
