@@ -7,7 +7,7 @@ Imports System.Xml.Linq
 ''' File > 打印: PrintExcel fills the template Config_Print_Mod.xls through the Excel stand-in
 ''' (stubs/ExcelInterop) and saves it to the file chosen in its save dialog. Each test sets a
 ''' model's default configuration as File > New does, changes a few items, exports it the way the
-''' menu handler does (FrmMain.6.vb) and reads the saved HTML table back.
+''' menu handler does (FrmMain.ModelMenus.vb) and reads the saved HTML table back.
 ''' PrintExcel asks for the file name with its own SaveFileDialog; a timer on the test thread
 ''' answers that dialog (Mono's managed dialog form: file name box and Save button) and closes the
 ''' message box that tells where the file is when nothing can open it.

@@ -1,6 +1,6 @@
 ' Stand-in for the genset controller (a device): the factory defaults its configuration
 ' registers start from. These are the 988 words of the program's InitConfig table
-' (OBLARIX/Initial_Value.3.vb, IndataConfig_Init), in InData order, copied here once;
+' (OBLARIX/Initial_Value.IndataConfig_Init.vb, IndataConfig_Init), in InData order, copied here once;
 ' GensetController.SeedConfiguration spreads them over the register blocks they come from.
 ' Index 73 depends on the model (1 for HGM7110-DC, 2 otherwise) and is set by the seed.
 
