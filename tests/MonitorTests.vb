@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Monitoring and calibration pages (issue 7): the panel's glyph table and LED rule, the keys'
+''' Monitoring and calibration pages: the panel's glyph table and LED rule, the keys'
 ''' remote commands, the data display, the event log, and the calibration writes handed to step
 ''' 11, each through the program's own code on the arrays the state machine fills.
 ''' </summary>
