@@ -604,6 +604,9 @@ LoopRead:
             Application.DoEvents()
         Loop
         Tmr_Rxd.Enabled = False
+        ' No reply in time, or a reply that does not echo the frame's tag and function, fails the
+        ' transfer.
+        If Tmr_Rxd_Flag OrElse Data(0) <> Addr OrElse Data(1) <> FunNum Then GoTo ErrorHandler
         ' Progress runs from 30 upward by chunks done. DataLeng is not yet reduced here, so 1040
         ' characters (10 chunks) show 30 after the first chunk and 93 after the last.
         If NowWriteZK AndAlso CountLeng >= RLeng Then FrmMain.ToolStripProgressBar1.Value = 30 + ((CountLeng \ RLeng - DataLeng \ RLeng) * 70) / (CountLeng \ RLeng)

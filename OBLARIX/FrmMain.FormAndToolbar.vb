@@ -71,11 +71,11 @@ Partial Public Class FrmMain
         prog = System.Diagnostics.Process.GetCurrentProcess.ProcessName
         Dim iwenjian As Integer
         ' Only one copy may run. If another process has the same name, the user is told and this
-        ' form is closed.
+        ' copy ends before it opens the port or saves any setting.
         Dim a As Integer = Process.GetProcessesByName(prog).Length
         If a > 1 Then
             MsgBox(Info(ParaSet.info_Text.是否打开此应用程序))
-            Me.Close()
+            End
         End If
         prog = vbNullString
         a = 0

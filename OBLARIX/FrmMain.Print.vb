@@ -211,12 +211,14 @@ Partial Public Class FrmMain
                             RegConfigStr = GetName(ii) & "=" & CStr(IndataConfig(ii))
                         End If
 
-                        If ((ii >= 356 And ii <= 281)) Then
-                            RegConfig = ii - 129
-                        ElseIf ((ii >= 285 And ii <= 292)) Then
-                            RegConfig = ii - 132
-                        ElseIf ((ii >= 319 And ii <= 329)) Then
-                            RegConfig = ii - 26 - 132
+                        ' 356..361 go to 147..152, 365..369 to 153..157 and 399..409 to
+                        ' 161..171.
+                        If ((ii >= 356 And ii <= 361)) Then
+                            RegConfig = ii - 209
+                        ElseIf ((ii >= 365 And ii <= 369)) Then
+                            RegConfig = ii - 212
+                        ElseIf ((ii >= 399 And ii <= 409)) Then
+                            RegConfig = ii - 26 - 212
                         ElseIf ((ii >= 333 And ii <= 335)) Then
                             RegConfig = ii - 3 - 26 - 132
                         ElseIf ((ii >= 340 And ii <= 343)) Then

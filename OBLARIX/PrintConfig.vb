@@ -113,6 +113,7 @@ Public Class PrintConfig
 
         ' Tries scales 100 down to 1 and returns the first whose total fits, counting wInc per
         ' visible column. For example, widths 300 and 200 with a 400 page fit at 78: 234 + 156 + 10 = 400.
+        ' When none fits, the smallest scale, 1, is used.
         For Scale As Integer = 100 To 1 Step -1
 
             Dim sum As Single = 0
@@ -129,6 +130,7 @@ Public Class PrintConfig
             End If
 
         Next
+        Return 1
 
     End Function
 

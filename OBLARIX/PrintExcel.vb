@@ -411,7 +411,7 @@ Public Class PrintExcel
             Else
                 excelsheet.Cells((PYExcel + 10), 1) = "传感器字符串"
             End If
-            excelsheet.Cells((PYExcel + 10), 2) = Define.Config_string.传感器4字符串
+            excelsheet.Cells((PYExcel + 10), 2) = Define.Config_string.传感器5字符串
             excelsheet.Cells(PYExcel, 2) = Switch_EC(ParaSet.SensorType_C, ParaSet.SensorType_E, 540, -1)
             excelsheet.Cells(PYExcel + 1, 2) = Switch_EC(ParaSet.Action_C2, ParaSet.Action_E2, 542, -1)
             ' The type stored at 540 chooses the unit list for E201 in the same way.

@@ -36,6 +36,8 @@ Public Class PrintExcelTests
                                               IndataConfig(155) = 1        ' GSM使能
                                               IndataConfig(851) = 1        ' 备用配置1 使能
                                               Config_string.维护报警显示字符串 = "换机油"
+                                              Config_string.传感器4字符串 = "传感器甲"   ' 可配置传感器1
+                                              Config_string.传感器5字符串 = "传感器乙"   ' 可配置传感器2
                                           End Sub)
         Assert.Equal("参数配置", rows(0)(0))
         Assert.Equal({"", "控制器型号:", "", "HGM7220"}, rows(1).Take(4).ToArray())
@@ -53,6 +55,8 @@ Public Class PrintExcelTests
         Assert.Equal("使能", Value(rows, "GSM配置", "GSM使能"))
         Assert.Equal("换机油", Value(rows, "定时及维护配置", "维护报警显示字符串"))
         Assert.Equal("使能", Value(rows, "备用配置1", "配置1使能设置"))
+        Assert.Equal("传感器甲", Value(rows, "可配置传感器1", "传感器字符串"))
+        Assert.Equal("传感器乙", Value(rows, "可配置传感器2", "传感器字符串"))
         ' The inputs keep all seven of theirs on the HGM72 models.
         Assert.Equal("开关量输入口7设置", rows(Row(rows, "开关量输入") + 19)(0))
         ' The battery block (template rows 333 to 369) is only for HGM7110-DC.

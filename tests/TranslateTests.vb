@@ -116,4 +116,42 @@ Public Class TranslateTests
         Assert.True(log.ToString().IndexOf("write 2033 = ") > fontEnd)
     End Sub
 
+    <Fact>
+    Public Sub StringWriteFailsWhenTheControllerGivesNoGoodReply()
+        ' A device that takes each frame and answers nothing, then one that answers with an
+        ' exception (function with bit 7 set).
+        Dim device As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Dim answer As Boolean = False
+        device.Start()
+        Dim serve As New Threading.Thread(Sub()
+                                              Try
+                                                  Using c As Net.Sockets.TcpClient = device.AcceptTcpClient(), s As IO.Stream = c.GetStream()
+                                                      Dim head(1) As Byte
+                                                      Do While s.Read(head, 0, 2) = 2
+                                                          Dim frame(head(0) * 256 + head(1) - 1) As Byte
+                                                          s.Read(frame, 0, frame.Length)
+                                                          If answer Then s.Write(New Byte() {0, 3, frame(0), frame(1) Or &H80, 1}, 0, 5)
+                                                      Loop
+                                                  End Using
+                                              Catch
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        serve.Start()
+        CommonV20.UsbHid.SimulatorPort = CType(device.LocalEndpoint, Net.IPEndPoint).Port
+        RealTimeData(170) = &H1C21 : MenuString = New String("4"c, 44)
+        closer.Start()
+        Try
+            For Each answer In {False, True}
+                ComCmd.WriteLangString = True
+                WorkNum = 13
+                HGM7200_Main()   ' step 14: the region's erase is refused, nothing more is sent
+                Assert.Equal(0, WorkNum)
+                Assert.True(ComData_Err)
+            Next
+        Finally
+            closer.Stop()
+            device.Stop()
+        End Try
+    End Sub
+
 End Class
